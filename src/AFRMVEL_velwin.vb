@@ -223,15 +223,14 @@ Friend Class AFRMVEL_velwin
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
         Try
             Dim i As Integer
-            ' This path has no drive letter, so it resolves against the root of the current drive.
-            FileOpen(1, "\gmap\VTIME2014.set", OpenMode.Output)
+            FileOpen(1, gm_pat & "\VTIME2014.set", OpenMode.Output)
             ' tid(0) to tid(12) are saved. For hp below, only 1 to 19 are written.
             For i = 0 To 12
                 WriteLine(1, tid(i))
             Next 'i
 
             FileClose(1)
-            FileOpen(1, "\gmap\Velwin2014.set", OpenMode.Output)
+            FileOpen(1, gm_pat & "\Velwin2014.set", OpenMode.Output)
             For i = 1 To 19
                 WriteLine(1, hp(i))
             Next 'i

@@ -191,7 +191,10 @@ Module OPENSAVE
 
             fnum = FreeFile()
 
-            Lenrec = 1
+            ' merge = "y" (Continent > Merge) appends after the loaded outline, as open_vgp does;
+            ' it holds for this one read.
+            If merge = "y" Then Lenrec = lencon + 1 Else Lenrec = 1
+            merge = ""
 
             FileOpen(fnum, filename, OpenMode.Random, , , 8)
 
@@ -206,7 +209,7 @@ Module OPENSAVE
                 Lenrec = Lenrec + 1
             Next
             FileClose(fnum)
-            ' Points are stored from index 1, so lencon equals the number of records read.
+            ' Points are stored from index 1, so lencon equals the number of points held.
             lencon = Lenrec - 1
             filecon = filename
             Exit Sub

@@ -68,7 +68,7 @@ Module VELWIN1
 
             TT = FreeFile()
             'Output file for drift
-            FileOpen(TT, "c:\gmap\data\output\Drift_Rotation.txt", OpenMode.Output)
+            FileOpen(TT, gm_pat & "\data\output\Drift_Rotation.txt", OpenMode.Output)
 
             PrintLine(TT, "Ref:", rlat & "/" & rlon, "(cm/yr)", "(cm/yr)")
 
@@ -288,12 +288,12 @@ Module VELWIN1
 
         HARLAND()
 
-        NO_file = Dir("\gmap\vTIME2014.set", vbNormal)
+        NO_file = Dir(gm_pat & "\VTIME2014.set", vbNormal)
         If NO_file <> "" Then
 
             ' Exactly 13 values go into tid(0..12), replacing HARLAND's; a shorter file raises an
             ' error at end of input.
-            FileOpen(1, "\gmap\VTIME2014.set", OpenMode.Input)
+            FileOpen(1, gm_pat & "\VTIME2014.set", OpenMode.Input)
             i = 0
             Do
                 Input(1, tid(i))
@@ -303,9 +303,9 @@ Module VELWIN1
         End If
 
 
-        NO_file = Dir("\gmap\VELwin2014.Set", vbNormal)
+        NO_file = Dir(gm_pat & "\Velwin2014.set", vbNormal)
         If NO_file <> "" Then
-            FileOpen(1, "\gmap\VELwin2014.Set", OpenMode.Input)
+            FileOpen(1, gm_pat & "\Velwin2014.set", OpenMode.Input)
             i = 1
             ' hp has slots up to 20, so the file may hold at most 20 values.
             Do While Not EOF(1)

@@ -641,8 +641,8 @@ Friend Class frmAni
         OPENSAVE.huskalat = OPENSAVE.alat
         OPENSAVE.huskalong = OPENSAVE.along
         Call vgp_rotate(2, eulerlat, OPENSAVE.alat, OPENSAVE.along)
-        frmEditor.Label6.Text = VB6.Format(OPENSAVE.eulerlat, "0.00")
-        frmEditor.Label7.Text = VB6.Format(OPENSAVE.eulerlo, "0.00")
+        frmEditor.latbox.Text = VB6.Format(OPENSAVE.eulerlat, "0.00")
+        frmEditor.Longbox.Text = VB6.Format(OPENSAVE.eulerlo, "0.00")
         For n = 1 To OPENSAVE.lenani
             vlat = Val(OPENSAVE.ANILAT(n))
             vlong = Val(OPENSAVE.ANILONG(n))

@@ -195,7 +195,7 @@ Partial Public Class frmEditor
         ChDir(My.Application.Info.DirectoryPath)
         ChDrive(My.Application.Info.DirectoryPath)
 
-        gm_pat = "c:\gmap"
+        gm_pat = My.Settings.DataFolder
         screencorrection = 1
         Dim tester As Object
         ' Formats 0.5 with the current culture and takes its second character, which is the

@@ -10,6 +10,10 @@ Partial Public Class frmEditor
 
 #Region "pol3d"
 
+  ' Globe view angles in degrees, turned by dragging on the globe.
+  Private TiltEast, TiltSouth As Double
+  Private Const vbBlue As Integer = &HFF0000
+
   Private Sub GlobeDisplay()
     Dim Circle(1000, 3) As Object
     Dim a, RadAngle, Latitude, Longitude, dip, l5, l6, l7 As Double

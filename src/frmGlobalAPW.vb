@@ -458,7 +458,7 @@ Friend Class frmGlobalAPW
 
         Gondwana = 13
 
-        Source = "\gmap\system\ROG2008\"
+        Source = gm_pat & "\system\ROG2008\"
 
         Text1.Text = Source
 
@@ -494,7 +494,7 @@ Friend Class frmGlobalAPW
         ' the combined files.
         Gondwana = 15
 
-        Source = "\gmap\system\Lule\"
+        Source = gm_pat & "\system\Lule\"
 
         Text1.Text = Source
 
@@ -560,7 +560,7 @@ Friend Class frmGlobalAPW
 
         Gondwana = 15
 
-        Source = "\gmap\system\Lule\"
+        Source = gm_pat & "\system\Lule\"
 
         Text1.Text = Source
 
@@ -628,7 +628,7 @@ Friend Class frmGlobalAPW
         ' combined files.
         Gondwana = 17
 
-        Source = "\gmap\system\CAS2010\"
+        Source = gm_pat & "\system\CAS2010\"
 
         Text1.Text = Source
 
@@ -704,7 +704,7 @@ Friend Class frmGlobalAPW
 
         Gondwana = 17
 
-        Source = "\gmap\system\CAS2010\"
+        Source = gm_pat & "\system\CAS2010\"
 
         Text1.Text = Source
 

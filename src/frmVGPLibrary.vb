@@ -2,7 +2,7 @@ Imports System.IO
 Public Class frmVGPLibrary
     Private Sub frmVGPLibrary_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' frmVGPLibrary - read dir and put all files in listbox
-        Dim dirInfo As New System.IO.DirectoryInfo("c:\gmap\data\vgps\Library Paths ESR2012")
+        Dim dirInfo As New System.IO.DirectoryInfo(gm_pat & "\data\vgps\Library Paths ESR2012")
         Dim fiArr As System.IO.FileInfo() = dirInfo.GetFiles()
         Dim fri As System.IO.FileInfo
         Dim vgpfile As String
@@ -29,7 +29,7 @@ Public Class frmVGPLibrary
 
     Private Sub ListBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox1.SelectedIndexChanged
         ' Selecting a file closes the form at once and leaves Tcancel unchanged.
-        filevgp = "c:\gmap\data\vgps\Library Paths ESR2012\" + ListBox1.Text
+        filevgp = gm_pat & "\data\vgps\Library Paths ESR2012\" + ListBox1.Text
         Me.Close()
     End Sub
 
@@ -41,7 +41,7 @@ Public Class frmVGPLibrary
     End Sub
 
     Private Sub ListBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox2.SelectedIndexChanged
-        filevgp = "c:\gmap\data\vgps\Library Paths ESR2012\" + ListBox2.Text
+        filevgp = gm_pat & "\data\vgps\Library Paths ESR2012\" + ListBox2.Text
         Me.Close()
     End Sub
 End Class

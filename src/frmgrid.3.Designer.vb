@@ -38,5 +38,5 @@ Partial Class frmgrid
     Friend WithEvents SortAgesIncreasingToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CompareAPWPathsOrPolesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents FaciesCEEDToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FaciesLANNOBEXToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 End Class

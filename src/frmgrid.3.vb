@@ -94,6 +94,7 @@ Partial Friend Class frmgrid
         Dim i As Integer
 
         Dim RADD, pdec As Double
+        Dim l As Double
         RADD = OPENSAVE.PI / 180
         Dim flat As String
 

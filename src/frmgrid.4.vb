@@ -162,7 +162,7 @@ Partial Friend Class frmgrid
         If w1 = "" Then
             mnuRotate.Visible = False
             C2CToolStripMenuItem.Visible = False
-            FaciesCEEDToolStripMenuItem.Visible = False
+            FaciesLANNOBEXToolStripMenuItem.Visible = False
         End If
 		load_grid()
 

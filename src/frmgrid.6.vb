@@ -255,7 +255,7 @@ Partial Class frmgrid
             mlip = FreeFile()
             mang = 1000
             ' The file is reopened for every row, so the run time grows with rows × grid nodes.
-            FileOpen(mlip, "c:\gmap\tomography\smean_2800.xyz", OpenMode.Input)
+            FileOpen(mlip, gm_pat & "\tomography\smean_2800.xyz", OpenMode.Input)
             Do While Not EOF(mlip)
 
                 Input(mlip, vlong)
@@ -389,7 +389,7 @@ Partial Class frmgrid
             Call calc_vgprot(alat, along, elat, elong, euler_lat, euler_lo, euler_v9)
             eulerv9 = euler_v9
             eulerlat = euler_lat
-            eulerlo = euler_v9
+            eulerlo = euler_lo
 
 
             ' Positive only when ages decrease down the table. Equal ages give 0, so no steps are
@@ -474,7 +474,7 @@ Partial Class frmgrid
 
     End Sub
 
-    Private Sub FaciesCEEDToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FaciesCEEDToolStripMenuItem.Click
+    Private Sub FaciesCEEDToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FaciesLANNOBEXToolStripMenuItem.Click
 
     End Sub
 
@@ -539,6 +539,7 @@ Partial Class frmgrid
         Dim ldummy As Integer
         Dim f1 As Double
         Dim lat1, long1 As Double
+        Dim l As Double
 
         pio = PI / 180
         dummy = InputBox("Use this flattening factor for all rows where f (dp column) is less than 1", "", 0.6)

@@ -47,7 +47,7 @@ Partial Class frmgrid
             Dim descr As String
             Dim glos As String
             Dim starage As Double
-            k = 1
+            Dim k As Integer = 1
             ' The body runs before EOF is tested, so a file with only a header line fails on the
             ' first Input.
             Do
@@ -146,7 +146,7 @@ Partial Class frmgrid
         Dim plang As Double
         Dim curlat As Double
         Dim curlong As Double
-        k = 1
+        Dim k As Integer = 1
         Do
             ' The field order differs from the facies files: the site comes first, and form and
             ' descr hold latitude and longitude.

@@ -32,7 +32,7 @@ Partial Friend Class frmgrid
     Public WithEvents _mnuCalcItem_4 As System.Windows.Forms.ToolStripMenuItem
     Public WithEvents dum900 As System.Windows.Forms.ToolStripSeparator
     Public WithEvents mnuSingle As System.Windows.Forms.ToolStripMenuItem
-    Public WithEvents tht9000 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents talnelio9000 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ReconstructEvaporitesPharerozoicToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CoalToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ReconstructTillitesPhanerozoicToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

@@ -185,7 +185,7 @@ Friend Class SmallC
                 temp = -a(j, i)
                 c = (a(j, j) - a(i, i)) / 2
                 s = temp / Math.Sqrt(temp * temp + c * c)
-                If c < 0 Then GoTo 7
+                If c >= 0 Then GoTo 7
                 s = -s
 7:
                 costheta = s / Math.Sqrt(2 * (1 + Math.Sqrt(1 - s * s)))
