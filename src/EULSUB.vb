@@ -110,7 +110,18 @@ Module EULSUB
             vgp(2, i) = t
         Next
     End Sub
+    ' The pole kept by euler_rotate with logisk = 1.
+    Private eu_lat, eu_lon, eu_ang As Double
+    ''' <summary>
+    ''' logisk = 1 keeps the pole LAT, LO, V9; logisk = 2 turns the point X (latitude), Y
+    ''' (longitude) about that pole in place, as rotate does. d and JJ carry nothing.
+    ''' </summary>
     Public Sub euler_rotate(ByRef logisk As Object, ByRef X As Object, ByRef Y As Object, ByRef d As String, ByRef JJ As Object)
+        If logisk = 1 Then
+            eu_lat = LAT : eu_lon = LO : eu_ang = V9
+        ElseIf logisk = 2 Then
+            rotate(eu_lat, eu_lon, eu_ang, X, Y)
+        End If
     End Sub
     ''' <summary>
     ''' Fisher mean of the poles in columns 6-7. Example: N = 10 and R = 9.5 give r1 = 1 -
