@@ -449,7 +449,7 @@ Partial Public Class frmEditor
 
     End Sub
 
-    Private Sub ReadArcGISShapefileToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReadArcGISShapefileToolStripMenuItem.Click
+    Private Sub ReadArcGISShapefileToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReadArcGISShapefileToolStripMenuItem.Click, ImportShapeFilesToolStripMenuItem.Click
         Dim lat As Single
         Dim lon As Single
         Dim m As Integer

@@ -22,6 +22,37 @@ Partial Public Class frmEditor
 
     End Sub
 
+    Private Sub SaveGPlatesRotationFileToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveGPlatesRotationFileToolStripMenuItem.Click
+        Try
+            CMDialog3Save.Filter = "GPlates Rotation File (*.rot)|*.rot"
+            CMDialog3Save.FilterIndex = 1
+            CMDialog3Save.FileName = "*.rot"
+            If CMDialog3Save.ShowDialog() <> DialogResult.OK Then Exit Sub
+            MRotFile.WriteRotFile(CMDialog3Save.FileName)
+        Catch
+            MsgBox("Something went wrong writing the file", MsgBoxStyle.Critical, "Save Rotation File")
+        End Try
+    End Sub
+
+    Private Sub RecalculateAllPlateCircuitsTo701ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RecalculateAllPlateCircuitsTo701ToolStripMenuItem.Click
+        ' Every plate of the loaded model becomes relative to the GPlates Ref_Id (Selected_Plate).
+        MRotFile.RecalculateToPlate(Selected_Plate)
+    End Sub
+
+    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
+        Dim Thinkform As PlatesId
+
+        Thinkform = New PlatesId
+        Thinkform.ShowDialog()
+        TextBox6.Text = Selected_Plate
+    End Sub
+
+    Private Sub TextBox6_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox6.TextChanged
+        ' Non-numeric text is ignored, so Selected_Plate keeps its last numeric value while the
+        ' box is being edited.
+        If IsNumeric(TextBox6.Text) Then Selected_Plate = TextBox6.Text
+    End Sub
+
     ''' <summary>
     ''' Maps a point to screen coordinates. When cnet starts with "m" the point is used as is;
     ''' otherwise it is first turned through kal * pie. The Y-derived value d drives the horizontal
