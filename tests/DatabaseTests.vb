@@ -1,0 +1,97 @@
+' Import > the two paleomagnetic databases, read from small SQLite files (Mono.Data.Sqlite) that
+' the tests write where the connection strings of tests/app.config point.
+Public Class DatabaseTests
+
+    ' Makes an empty folder and points |DataDirectory|, which the test config's connection strings
+    ' name, at it.
+    Private Shared Function NewDataFolder() As String
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "gmap_db_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(dir)
+        AppDomain.CurrentDomain.SetData("DataDirectory", dir)
+        Return dir
+    End Function
+
+    ' Writes a SQLite file of that name in a new data folder, holding one table; each row's values
+    ' go in as parameters.
+    Private Shared Sub MakeDb(name As String, createSql As String, insertSql As String, rows As Object()())
+        Using conn As DbConnection = DbProviderFactories.GetFactory("Mono.Data.Sqlite").CreateConnection()
+            conn.ConnectionString = "Data Source=" & Path.Combine(NewDataFolder(), name)
+            conn.Open()
+            Dim cmd As DbCommand = conn.CreateCommand()
+            cmd.CommandText = createSql
+            cmd.ExecuteNonQuery()
+            cmd.CommandText = insertSql
+            For Each row As Object() In rows
+                cmd.Parameters.Clear()
+                For Each v As Object In row
+                    Dim p As DbParameter = cmd.CreateParameter()
+                    p.Value = v
+                    cmd.Parameters.Add(p)
+                Next
+                cmd.ExecuteNonQuery()
+            Next
+        End Using
+    End Sub
+
+    <Fact>
+    Sub GlobalDatabase_LoadFilterAndCopyToVgp()
+        MakeDb("Gobal2003_OneTable.sqlite",
+            "CREATE TABLE pmout (ID INTEGER, Demagcode REAL, LOMAGAGE REAL, HIMAGAGE REAL, CONTINENT TEXT, Place TEXT, Authors TEXT, Rocktype TEXT, Dec REAL, Inc REAL, ED95 REAL, SLAT REAL, SLONG REAL, PLAT REAL, PLONG REAL)",
+            "INSERT INTO pmout VALUES (?,?,?,?,?,?,?,?,?,?,?,?,?,?,?)",
+            {New Object() {1, 3, 250, 300, "Europe", "Oslo, Norway", "Smith A.", "basalt", 10, 20, 5, 60, 10, 70, 150},
+             New Object() {2, 2, 3800, 4500, "Africa", "Kaapvaal, South Africa", "Jones B.", "gabbro", 30, -40, 8, -26, 28, -10, 20},
+             New Object() {3, 1, 100, 120, "Asia", "Tarim, China", "Li C.", "red beds", 5, 45, DBNull.Value, 40, 80, 75, 190}})
+        Tcancel = -1
+
+        Dim f As New GlobalPMDbase
+        f.Show()
+        Assert.Equal(3, f.Gobal2003_OneTableDataSet.pmout.Count)
+        ' The default limits (demag code >= 0, ages 0 to 4000) drop the pole aged 3800-4500.
+        f.Button2.PerformClick()
+        Assert.Equal(2, f.BindingSource1.Count)
+        f.CopyToGPFormatToolStripMenuItem1.PerformClick()
+
+        Assert.Equal(2, lenvgp)
+        Assert.Equal(0, Tcancel)
+        ' Sorted by LOMAGAGE: the Tarim pole first, its null ED95 stored as 0, its age the midpoint.
+        Assert.Equal({5.0, 45.0, 0.0, 40.0, 80.0, 75.0, 190.0, 0.0, 0.0, 110.0}, Enumerable.Range(1, 10).Select(Function(k) vgp(k, 1)).ToArray())
+        Assert.Equal(275.0, vgp(10, 2))
+        Assert.Equal("3  Europe [Place: Oslo, Norway] [Rocktype: basalt] [LOW/HIGH MAG AGE: 250/300] [Authors: Smith A.]", gp(2))
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Sub PrecambrianDatabase_LoadFilterAndCopyToVgp()
+        MakeDb("PrecambrianDB_Aug2014.sqlite",
+            "CREATE TABLE [_2014-08-05_20-20] (ID INTEGER, AV REAL, Authors TEXT, Craton TEXT, C TEXT, ""Rock unit"" TEXT, LMA REAL, HMA REAL, Isoage TEXT, Age REAL, D REAL, I REAL, A95 REAL, Slat REAL, Slon REAL, Plat REAL, Plon REAL)",
+            "INSERT INTO [_2014-08-05_20-20] VALUES (?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?)",
+            {New Object() {1, 5, "Virtanen K.", "Baltica", "Finland", "Dyke A", 1800, 1900, "1850", 1850, 10, 50, 4, 62, 25, 40, 200},
+             New Object() {2, 0, "Korhonen L.", "Baltica", "Sweden", "Sill B", 1500, 1600, "1550", 1550, 20, 30, 6, 60, 15, 20, 180},
+             New Object() {3, 3, "Mills M.", "Laurentia", "Canada", "Dyke C", 1100, 1300, "1200", 1200, 290, 40, DBNull.Value, 48, -80, 30, 170}})
+        Tcancel = -1
+
+        Dim f As New PrecambrianDBASE
+        f.Show()
+        Assert.Equal(3, f.PrecambrianDB_Aug2014DataSet1.__2014_08_05_20_20.Count)
+        ' The default Q-factor limit of 1 drops the pole graded 0.
+        f.Button2.PerformClick()
+        Assert.Equal(2, f.BindingSource1.Count)
+        f.CopyToVGPFormatToolStripMenuItem.PerformClick()
+
+        Assert.Equal(2, lenvgp)
+        Assert.Equal(0, Tcancel)
+        ' Sorted by Age: the 1200 Ma pole first, its null A95 stored as 0.
+        Assert.Equal({290.0, 40.0, 0.0, 48.0, -80.0, 30.0, 170.0, 0.0, 0.0, 1200.0}, Enumerable.Range(1, 10).Select(Function(k) vgp(k, 1)).ToArray())
+        Assert.Equal(1850.0, vgp(10, 2))
+        Assert.Equal("5  Dyke A [Craton: Baltica] [LOW/HIGH MAG AGE: 1800/1900 [IsoAge: 1850] [Authors: Virtanen K.]", gp(2))
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Sub Fill_SettingNamingMissingFile_Throws()
+        NewDataFolder()
+        Dim ds As New Gobal2003_OneTableDataSet
+        Assert.ThrowsAny(Of DbException)(Function() New Gobal2003_OneTableDataSetTableAdapters.pmoutTableAdapter().Fill(ds.pmout))
+    End Sub
+
+End Class
