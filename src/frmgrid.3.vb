@@ -370,7 +370,8 @@ Partial Friend Class frmgrid
             Dim re = MsgBox("APW spline Success - now loading Spline File (this erases original file in Memory)", MsgBoxStyle.OkCancel + MsgBoxStyle.Critical, ".")
             ' A result of 2 is Cancel, which keeps the current poles in memory.
             If re = 2 Then Exit Sub
-            filevgp = gm_pat & "\" & splinename & ".VGP"
+            ' pascal writes the spline file in the working directory, with a lower-case extension.
+            filevgp = CurDir() & "\" & splinename & ".vgp"
             fnum = Dir(filevgp)
             ' The spline file replaces the poles in memory, and the form closes only when that
             ' file exists.

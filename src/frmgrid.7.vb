@@ -185,6 +185,11 @@ Partial Class frmgrid
 #Region "Plate Data Clean-Up"
     Private Sub ExcelFileToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExcelFileToolStripMenuItem.Click
         My.Forms.ReadExcel.ShowDialog()
+        ' The rows read replace the table, which shows them as the other imports do.
+        If Tcancel = 0 Then
+            gridmode = ""
+            load_grid()
+        End If
     End Sub
 #End Region
 #Region "Age Density"
