@@ -52,12 +52,15 @@ Public Module Dialogs
 
     Private Sub ticker_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles ticker.Tick
         If pending.Count = 0 Then ticker.Stop() : Return
+        ' A closed dialog is only hidden; its default instance may open again and be answered again.
+        handled.RemoveWhere(Function(f) Not f.Visible)
         For Each f As Form In Application.OpenForms
             If f.Visible AndAlso Not handled.Contains(f) AndAlso pending(0).Key(f) Then
                 handled.Add(f)
                 Dim act = pending(0).Value
                 pending.RemoveAt(0)
-                act(f)
+                ' Posted, so that an answer which opens another dialog does not stop the timer.
+                f.BeginInvoke(New MethodInvoker(Sub() act(f)))
                 Return
             End If
         Next
