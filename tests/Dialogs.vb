@@ -18,20 +18,36 @@ Public Module Dialogs
         Queue(Function(f) f.GetType().Name.Contains("MessageBox"), Sub(f) Press(f, caption))
     End Sub
 
+    ''' <summary>Answers the next open or save file dialog with fileName.</summary>
+    Public Sub AnswerFile(ByVal fileName As String)
+        ' Mono's file dialog opens on the desktop folder and stops with a message where it is missing.
+        Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory))
+        Queue(Function(f) f.GetType().FullName.StartsWith("System.Windows.Forms.CommonDialog"),
+              Sub(f)
+                  ' The file name box is the editable one of the dialog's two combo boxes.
+                  For Each c As Control In f.Controls
+                      If TypeOf c Is ComboBox AndAlso DirectCast(c, ComboBox).DropDownStyle <> ComboBoxStyle.DropDownList Then c.Text = fileName
+                  Next
+                  If Not Press(f, "Open") Then Press(f, "Save")
+              End Sub)
+    End Sub
+
     ''' <summary>Clicks the first visible button of form whose text is caption.</summary>
-    Public Sub Press(ByVal form As Control, ByVal caption As String)
+    Public Function Press(ByVal form As Control, ByVal caption As String) As Boolean
         For Each c As Control In form.Controls
             If TypeOf c Is Button AndAlso c.Text.Replace("&", "") = caption Then
                 DirectCast(c, Button).PerformClick()
-                Return
+                Return True
             End If
-            If c.HasChildren Then Press(c, caption)
+            If c.HasChildren AndAlso Press(c, caption) Then Return True
         Next
-    End Sub
+        Return False
+    End Function
 
-    ''' <summary>Forgets answers that no dialog took (called by each test's start).</summary>
+    ''' <summary>Forgets answers that no dialog took, and the dialogs answered (called by each test's start).</summary>
     Public Sub Reset()
         pending.Clear()
+        handled.Clear()
     End Sub
 
     Public ReadOnly Property Unanswered As Integer
@@ -52,11 +68,11 @@ Public Module Dialogs
 
     Private Sub ticker_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles ticker.Tick
         If pending.Count = 0 Then ticker.Stop() : Return
-        ' A closed dialog is only hidden; its default instance may open again and be answered again.
-        handled.RemoveWhere(Function(f) Not f.Visible)
         For Each f As Form In Application.OpenForms
             If f.Visible AndAlso Not handled.Contains(f) AndAlso pending(0).Key(f) Then
                 handled.Add(f)
+                ' A closed dialog is only hidden; its default instance may open again and be answered again.
+                AddHandler f.VisibleChanged, Sub() If Not f.Visible Then handled.Remove(f)
                 Dim act = pending(0).Value
                 pending.RemoveAt(0)
                 ' Posted, so that an answer which opens another dialog does not stop the timer.
