@@ -18,6 +18,16 @@ Public Module Dialogs
         Queue(Function(f) f.GetType().Name.Contains("MessageBox"), Sub(f) Press(f, caption))
     End Sub
 
+    ''' <summary>Answers the next InputBox with text (OK), or cancels it when text is Nothing.</summary>
+    Public Sub AnswerInput(ByVal text As String)
+        Queue(Function(f) f.GetType() Is GetType(Form) AndAlso f.Controls.OfType(Of TextBox)().Any(),
+              Sub(f)
+                  If text Is Nothing Then Press(f, "Cancel") : Return
+                  f.Controls.OfType(Of TextBox)().First().Text = text
+                  Press(f, "OK")
+              End Sub)
+    End Sub
+
     ''' <summary>Answers the next open or save file dialog with fileName.</summary>
     Public Sub AnswerFile(ByVal fileName As String)
         ' Mono's file dialog opens on the desktop folder and stops with a message where it is missing.
