@@ -42,7 +42,7 @@ Public Class ShapeFileTests
         Dim b = BitConverter.GetBytes(x) : Array.Reverse(b) : Return b
     End Function
 
-    Private Function TwoPolygons() As String
+    Friend Function TwoPolygons() As String
         Dim sq1 = New Double() {10, 50, 10, 60, 20, 60, 10, 50}
         Dim sq2a = New Double() {-30, -10, -30, 0, -20, -10, -30, -10}
         Dim sq2b = New Double() {100, 5, 110, 5, 100, 15, 100, 5}
