@@ -487,7 +487,6 @@
 		Me.plate.Name = "plate"
 		Me.plate.Size = New System.Drawing.Size(35, 20)
 		Me.plate.TabIndex = 60
-		Me.plate.Text = "0"
 		'
 		'Label5
 		'

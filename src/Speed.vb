@@ -519,7 +519,7 @@ Partial Friend Class Speed
 
             'STAGE ANGLE (SIMPLE ANGLE)
 
-            angle(datay(j), datax(j), datay(j + 1), datax(j + 1), TotalAngle2)
+            angle(datay(j), datax(j), datay(j + 1), datax(j + 1), TotalAngle(j + 1))
 
             '********************************************************************************
 
@@ -991,7 +991,7 @@ Partial Friend Class Speed
             str = str & vbTab & DataGridView1.DataSource.Item(i1)("Velocity (cm/yr)").ToString
             str = str & vbTab & DataGridView1.DataSource.Item(i1)("Angle").ToString
             str = str & vbTab & DataGridView1.DataSource.Item(i1)("Stagepole Lat").ToString
-            str = str & vbTab & DataGridView1.DataSource.Item(i1)("Stagepole Angle").ToString
+            str = str & vbTab & DataGridView1.DataSource.Item(i1)("Stagepole Long").ToString
             str = str & vbTab & DataGridView1.DataSource.Item(i1)("Omega(Deg/Ma)").ToString
 
             PrintLine(11, str)
