@@ -220,6 +220,7 @@ Partial Friend Class frmgrid
         ' t ends one past the last record read, so an empty file gives lenvgp = 0.
         OPENSAVE.lenvgp = t - 1
         FileClose(1)
+        load_grid()
 
     End Sub
 
@@ -491,7 +492,7 @@ jabba:
         Dim new_rot As Integer
         Dim line As String
 
-        FileOpen(71, OPENSAVE.gm_pat & "\data_cylelio\lips\lipcenters.txt", OpenMode.Input)
+        FileOpen(71, OPENSAVE.gm_pat & "\data_cylelio\LIPS\lipcenters.txt", OpenMode.Input)
 
         ' The first line is a header and is skipped.
         line = LineInput(71)
