@@ -35,11 +35,11 @@ Public Class GlobalApwTests
     End Function
 
     ' Writes one pole (site 0N 20E, pole 60N 20E, 10 Ma, dp 1) in each file of the window's list;
-    ' plate 101's file gets first101 (a record's ten values, from Dec) in front.
-    Private Shared Sub WriteSources(ByVal f As frmGlobalAPW, ParamArray first101 As Double())
+    ' plate 101's file gets first101 (records of ten values, from Dec) in front.
+    Private Shared Sub WriteSources(ByVal f As frmGlobalAPW, ParamArray first101 As Double()())
         For Each item As String In f.List1.Items
             Dim recs As New List(Of Double())
-            If item.StartsWith("101") AndAlso first101.Length > 0 Then recs.Add(first101)
+            If item.StartsWith("101") Then recs.AddRange(first101)
             recs.Add({0, 0, 5, 0, 20, 60, 20, 1, 1, 10})
             Dim sb As New Text.StringBuilder
             For Each r In recs
@@ -59,7 +59,7 @@ Public Class GlobalApwTests
 
     ' Runs Calculate on the ROG2008 set (first101 in front in plate 101's file) with the boxes set by
     ' setUp; returns plate 101's output file, a value a line, unquoted.
-    Private Function Plate101(ByVal setUp As Action(Of frmGlobalAPW), ParamArray first101 As Double()) As String()
+    Private Function Plate101(ByVal setUp As Action(Of frmGlobalAPW), ParamArray first101 As Double()()) As String()
         InGlobalApw(Sub(f)
                         f.Command4.PerformClick()
                         WriteSources(f, first101)
@@ -73,7 +73,7 @@ Public Class GlobalApwTests
     Public Sub Calculate_RotatesEachSourceFile_WritesPlateCombinedFilesAndTable()
         Dim g = InGlobalApw(Sub(f)
                                 f.Command4.PerformClick()
-                                WriteSources(f, 0, 0, 5, 0, 20, 60, 20, 1, 1, 50)
+                                WriteSources(f, {0, 0, 5, 0, 20, 60, 20, 1, 1, 50})
                                 f.Command1.PerformClick()
                             End Sub)
         Assert.Equal(0, Dialogs.Unanswered)
@@ -89,27 +89,20 @@ Public Class GlobalApwTests
     End Sub
 
     <Fact>
-    Public Sub SourceSets_ListTheirFolderAndFiles_ExitWritesNothing()
-        Dim shown As New List(Of String)
+    Public Sub SourceSetsAndPlate_WithNoRotationFileCalculateWarns_NothingWritten()
+        Dim shown As New List(Of String), plate As String = ""
         Dim see = Sub(f As frmGlobalAPW) shown.Add(Mid(f.Text1.Text, Len(data) + 1) & " " & f.List1.Items.Count & " " & CStr(f.List1.Items(12)))
+        [Global].DefaultRotFile = ""
         InGlobalApw(Sub(f)
+                        ' No rotation file: a warning, and the window stays.
+                        Dialogs.AnswerMessage("OK")
+                        f.Command1.PerformClick()
+                        ' The source sets (Load's is CAS2010): folder, number of files, the 13th file.
                         see(f)
                         For Each b In {f.Command4, f.Command5, f.Command6, f.Command7}
                             b.PerformClick()
                             see(f)
                         Next
-                        f.mnuexit.PerformClick()
-                    End Sub)
-        Assert.Equal({"\system\CAS2010\ 28 501India_Pakistan_2009.vgp", "\system\ROG2008\ 13 701southafrica2004.vgp",
-                      "\system\Lule\ 26 501India_Pakistan_Fcorrected.vgp", "\system\Lule\ 26 501India_Pakistan_2009.vgp",
-                      "\system\CAS2010\ 28 501India_Pakistan_2009.vgp"}, shown)
-        Assert.Empty(Directory.GetFiles(apw))
-    End Sub
-
-    <Fact>
-    Public Sub SelectPlate_SetsThePlateTheDataSetIsFor()
-        Dim plate As String = ""
-        InGlobalApw(Sub(f)
                         Dialogs.Answer(Of PlatesId)(Sub(p)
                                                         p.List1.SelectedIndex = 0
                                                         p.Command2.PerformClick()
@@ -118,41 +111,33 @@ Public Class GlobalApwTests
                         plate = f.Text5.Text
                         f.mnuexit.PerformClick()
                     End Sub)
+        Assert.Equal({"\system\CAS2010\ 28 501India_Pakistan_2009.vgp", "\system\ROG2008\ 13 701southafrica2004.vgp",
+                      "\system\Lule\ 26 501India_Pakistan_Fcorrected.vgp", "\system\Lule\ 26 501India_Pakistan_2009.vgp",
+                      "\system\CAS2010\ 28 501India_Pakistan_2009.vgp"}, shown)
         Assert.Equal({"101", "101"}, {plate, CStr([Global].Selected_Plate)})
-    End Sub
-
-    <Fact>
-    Public Sub Calculate_WithNoRotationFile_WarnsAndWritesNothing()
-        [Global].DefaultRotFile = ""
-        InGlobalApw(Sub(f)
-                        Dialogs.AnswerMessage("OK")
-                        f.Command1.PerformClick()
-                        f.mnuexit.PerformClick()
-                    End Sub)
         Assert.Equal(0, Dialogs.Unanswered)
         Assert.Empty(Directory.GetFiles(apw))
     End Sub
 
     <Fact>
-    Public Sub Sediments_FlatteningCorrectedOrExcludedByTheirDpColumn()
-        ' A sediment (dp 0.5, inclination 30) in front of plate 101's lava pole (dp 1).
-        Dim sediment = {0.0, 30, 5, 0, 20, 60, 20, 0.5, 1, 50}
-        ' Unflattened with f = 0.60: tan I' = tan 30 / 0.6; dm marks the corrected pole.
-        Dim recs = Plate101(Sub(f) f.Check4.Checked = True, sediment)
+    Public Sub Sediments_FlatteningCorrectedByTheirDpColumn()
+        ' A sediment (dp 0.5, inclination 30) in front of plate 101's lava pole (dp 1), unflattened
+        ' with f = 0.60: tan I' = tan 30 / 0.6; dm marks the corrected pole. The lava pole stays.
+        Dim recs = Plate101(Sub(f) f.Check4.Checked = True, {0, 30, 5, 0, 20, 60, 20, 0.5, 1, 50})
         Assert.Equal({"43.90", "-999.00", "0.00", "1.00"}, {recs(2), recs(9), recs(13), recs(20)})
-        ' Excluded: only the lava pole is left.
-        recs = Plate101(Sub(f) f.Check3.Checked = True, sediment)
-        Assert.Equal({"11", "0.00", "1.00"}, {recs.Length.ToString(), recs(2), recs(8)})
     End Sub
 
     <Fact>
-    Public Sub NonDipole_G2CorrectsTheInclinationAndRecomputesThePole()
+    Public Sub NonDipole_G2CorrectsTheInclinationAndRecomputesThePole_SedimentsExcluded()
         ' With G2 = G3 = 0.1 an inclination of 30 is found at colatitude 65.5, where a dipole gives
-        ' 42.35; the pole 65.5 degrees north of the site, then turned 10 degrees south.
+        ' 42.35; the pole 65.5 degrees north of the site, then turned 10 degrees south. The sediment
+        ' in front of it (dp 0.5) is left out.
         Dim recs = Plate101(Sub(f)
                                 f.Check2.Checked = True
+                                f.Check3.Checked = True
                                 f.Text2.Text = "0.1"
-                            End Sub, 0, 30, 5, 0, 20, 60, 20, 1, 1, 50)
+                            End Sub, {0, 30, 5, 0, 20, 60, 20, 0.5, 1, 50}, {0, 30, 5, 0, 20, 60, 20, 1, 1, 50})
+        Assert.Equal(22, recs.Length)
         Assert.Equal({"42.35", "55.50", "20.00"}, {recs(2), recs(6), recs(7)})
     End Sub
 End Class

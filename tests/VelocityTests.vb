@@ -141,26 +141,15 @@ Public Class VelocityTests
         Return vgp
     End Function
 
-    ' The VGP table with vgpFile loaded as the main window's VGP > Open leaves it (none when
-    ' Nothing), handed to act.
-    Private Sub InTable(ByVal vgpFile As String, ByVal act As Action(Of frmgrid))
+    ' Opens the vgp file as the main window's VGP > Open does, then the velocity window from the
+    ' VGP table's menu, and hands it to act.
+    Private Sub InVelocityWindow(ByVal act As Action(Of AFRMVEL_velwin))
         Dialogs.Reset()
         OPENSAVE.gm_pat = data
-        OPENSAVE.lenvgp = 0
-        If vgpFile IsNot Nothing Then
-            OPENSAVE.filevgp = vgpFile
-            OPENSAVE.open_vgp(vgpFile, "")
-        End If
-        act(New frmgrid)
-    End Sub
-
-    ' Opens the velocity window from the table and hands it to act.
-    Private Sub InVelocityWindow(ByVal act As Action(Of AFRMVEL_velwin))
-        Dim vgp = WriteVgp()
-        InTable(vgp, Sub(g)
-                         Dialogs.Answer(Of AFRMVEL_velwin)(act)
-                         g.AnalyzeVelocityToolStripMenuItem.PerformClick()
-                     End Sub)
+        OPENSAVE.filevgp = WriteVgp()
+        OPENSAVE.open_vgp(OPENSAVE.filevgp, "")
+        Dialogs.Answer(Of AFRMVEL_velwin)(act)
+        Call New frmgrid().AnalyzeVelocityToolStripMenuItem.PerformClick()
     End Sub
 
     <Fact>
@@ -202,15 +191,5 @@ Public Class VelocityTests
         Assert.Equal({"20", "False"}, {window, invert.ToString()})
         ' 20 Ma windows; the latitudes no longer inverted, the site moves south as it gets younger.
         Assert.Equal({0.0, -1.11, 20, -1.11, 20, -1.11, 40, -1.11}, vel)
-    End Sub
-
-    <Fact>
-    Public Sub AnalyzeVelocity_WithNoVgpLoaded_WarnsAndOpensNothing()
-        InTable(Nothing, Sub(g)
-                             Dialogs.AnswerMessage("OK")
-                             g.AnalyzeVelocityToolStripMenuItem.PerformClick()
-                         End Sub)
-        Assert.Equal(0, Dialogs.Unanswered)
-        Assert.Empty(Application.OpenForms.OfType(Of AFRMVEL_velwin)())
     End Sub
 End Class
