@@ -299,9 +299,8 @@ Namespace AxMetaDrawLib
         ''' <summary>Puts the picture on the clipboard; 0 on success.</summary>
         Public Function CopyToClipboard(ByVal flags As Integer, ByVal obj As Object) As Short
             Try
-                Using bmp As Bitmap = Picture()
-                    Clipboard.SetImage(bmp)
-                End Using
+                ' Not disposed: Mono's clipboard reads the picture when it is asked for it.
+                Clipboard.SetImage(Picture())
                 Return 0
             Catch ex As Exception
                 Return 1
