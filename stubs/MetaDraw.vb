@@ -299,7 +299,7 @@ Namespace AxMetaDrawLib
         ''' <summary>Puts the picture on the clipboard; 0 on success.</summary>
         Public Function CopyToClipboard(ByVal flags As Integer, ByVal obj As Object) As Short
             Try
-                ' Not disposed: Mono's clipboard keeps the image and reads it when asked.
+                ' Not disposed: Mono's clipboard reads the picture when it is asked for it.
                 Clipboard.SetImage(Picture())
                 Return 0
             Catch ex As Exception
