@@ -12,15 +12,16 @@ Public Class frmVGPLibrary
 
 
         For Each fri In fiArr
-            vgpfile = fri.ToString
+            ' The bare name: the selection handlers add the folder (FileInfo.ToString is the full path on Mono).
+            vgpfile = fri.Name
 
             ' InStr is 1-based and gives 0 when absent, so only F6 after the first character sends
             ' a file to ListBox2; a name starting with F6 stays in ListBox1.
             count1 = InStr(vgpfile, "F6")
             If count1 > 1 Then
-                ListBox2.Items.Add(fri)
+                ListBox2.Items.Add(vgpfile)
             Else
-                ListBox1.Items.Add(fri)
+                ListBox1.Items.Add(vgpfile)
             End If
 
         Next
