@@ -143,11 +143,13 @@ Public Class ContinentPickerTests
         Assert.Equal({"L_F6_Laurentia.vgp"}, lists(1))
         Assert.Equal({"1", "kept", "0"}, {CStr(OPENSAVE.lenvgp), OPENSAVE.gp(1), CStr(OPENSAVE.Tcancel)})
 
+        ed.MDraw.Clear()
         Dialogs.Answer(Of frmVGPLibrary)(Sub(f) f.ListBox2.SelectedIndex = 0)
         ed.LibraryToolStripMenuItem1.PerformClick()
         Assert.Equal(2, OPENSAVE.lenvgp)
         Assert.Equal({"L1", "L2"}, {OPENSAVE.gp(1), OPENSAVE.gp(2)})
         Assert.Equal({65.0, 75.0, 200.0}, {OPENSAVE.vgp(6, 2), OPENSAVE.vgp(7, 2), OPENSAVE.vgp(10, 2)})
         Assert.Equal("VGP", OPENSAVE.mo)
+        Assert.Contains(TestProgram.Drawn(ed.MDraw), Function(o) o.Key = 9 AndAlso o.Value.Length = 5)
     End Sub
 End Class

@@ -1,5 +1,5 @@
-' Import > the two paleomagnetic databases, read from small SQLite files (Mono.Data.Sqlite) that
-' the tests write where the connection strings of tests/app.config point.
+' Import > the global paleomagnetic database (the Precambrian one: VgpTable2Tests), read from small
+' SQLite files (Mono.Data.Sqlite) that the tests write where the connection strings of tests/app.config point.
 Public Class DatabaseTests
 
     ' Makes an empty folder and points |DataDirectory|, which the test config's connection strings
@@ -60,32 +60,6 @@ Public Class DatabaseTests
         f.Dispose()
     End Sub
 
-    <Fact>
-    Sub PrecambrianDatabase_LoadFilterAndCopyToVgp()
-        MakeDb("PrecambrianDB_Aug2014.sqlite",
-            "CREATE TABLE [_2014-08-05_20-20] (ID INTEGER, AV REAL, Authors TEXT, Craton TEXT, C TEXT, ""Rock unit"" TEXT, LMA REAL, HMA REAL, Isoage TEXT, Age REAL, D REAL, I REAL, A95 REAL, Slat REAL, Slon REAL, Plat REAL, Plon REAL)",
-            "INSERT INTO [_2014-08-05_20-20] VALUES (?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?)",
-            {New Object() {1, 5, "Virtanen K.", "Baltica", "Finland", "Dyke A", 1800, 1900, "1850", 1850, 10, 50, 4, 62, 25, 40, 200},
-             New Object() {2, 0, "Korhonen L.", "Baltica", "Sweden", "Sill B", 1500, 1600, "1550", 1550, 20, 30, 6, 60, 15, 20, 180},
-             New Object() {3, 3, "Mills M.", "Laurentia", "Canada", "Dyke C", 1100, 1300, "1200", 1200, 290, 40, DBNull.Value, 48, -80, 30, 170}})
-        Tcancel = -1
-
-        Dim f As New PrecambrianDBASE
-        f.Show()
-        Assert.Equal(3, f.PrecambrianDB_Aug2014DataSet1.__2014_08_05_20_20.Count)
-        ' The default Q-factor limit of 1 drops the pole graded 0.
-        f.Button2.PerformClick()
-        Assert.Equal(2, f.BindingSource1.Count)
-        f.CopyToVGPFormatToolStripMenuItem.PerformClick()
-
-        Assert.Equal(2, lenvgp)
-        Assert.Equal(0, Tcancel)
-        ' Sorted by Age: the 1200 Ma pole first, its null A95 stored as 0.
-        Assert.Equal({290.0, 40.0, 0.0, 48.0, -80.0, 30.0, 170.0, 0.0, 0.0, 1200.0}, Enumerable.Range(1, 10).Select(Function(k) vgp(k, 1)).ToArray())
-        Assert.Equal(1850.0, vgp(10, 2))
-        Assert.Equal("5  Dyke A [Craton: Baltica] [LOW/HIGH MAG AGE: 1800/1900 [IsoAge: 1850] [Authors: Virtanen K.]", gp(2))
-        f.Dispose()
-    End Sub
 
     <Fact>
     Sub Fill_SettingNamingMissingFile_Throws()

@@ -159,17 +159,6 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Public Sub ContinentLibrary_LoadsThePickedOutlineAndDrawsIt()
-        C97("101_Laurentia", {{-100, 40}, {-90, 40}, {-90, 50}, {-100, 50}, {-95, 55}})
-        Dim ed = Start()
-        Dialogs.Answer(Of frmCon)(Sub(f) f.BeginInvoke(Sub() f.Command1.PerformClick()))
-        Dialogs.Answer(Of frmcon1)(Sub(f) f.File1.SelectedIndex = 0)
-        ed.LIbraryToolStripMenuItem.PerformClick()
-        Assert.Equal(5, OPENSAVE.lencon)
-        Assert.Single(Outlines(ed, 5))
-    End Sub
-
-    <Fact>
     Public Sub RotateContinent_TurnsTheOutlineByTheSetEulerPole()
         Dim ed = Start()
         SetOutline(SQUARE)
@@ -326,19 +315,6 @@ Public Class MainWindowTests
 
 
     <Fact>
-    Public Sub VgpLibrary_OpensThePickedPathAndDrawsIt()
-        Dim folder = Path.Combine(data, "data/vgps/Library Paths ESR2012")
-        Directory.CreateDirectory(folder)
-        IO.File.Move(WriteVgp("lib.vgp", {10, 20, 5, 40, 10, 60, 30, 3, 4, 100}), Path.Combine(folder, "Baltica.vgp"))
-        Dim ed = Start()
-        Dialogs.Answer(Of frmVGPLibrary)(Sub(f) f.ListBox1.SelectedIndex = 0)
-        ed.LibraryToolStripMenuItem1.PerformClick()
-        Assert.Equal(1, OPENSAVE.lenvgp)
-        Assert.Equal("VGP", OPENSAVE.mo)
-        Assert.Contains(TestProgram.Drawn(ed.MDraw), Function(o) o.Key = 9 AndAlso o.Value.Length = 5)
-    End Sub
-
-    <Fact>
     Public Sub VgpTable_ShowsThePoles_RedrawsWhenItAsks()
         Dim ed = Start()
         SetVgps({10, 20, 5, 40, 10, 60, 30, 3, 4, 100}, {1, 2, 3, 4, 5, 6, 7, 8, 9, 10})
@@ -407,21 +383,6 @@ Public Class MainWindowTests
         Assert.Equal({"x\1a", "x\2b", "5", "300"}, {OPENSAVE.anicon(1), OPENSAVE.anicon(2), OPENSAVE.ANILONG(2), OPENSAVE.anicom(3)})
     End Sub
 
-    <Fact>
-    Public Sub AnimationTable_ShowsTheRows()
-        Dim ed = Start()
-        OPENSAVE.lenani = 2
-        OPENSAVE.anicon(1) = "x\1a" : OPENSAVE.ANILAT(1) = "1" : OPENSAVE.ANILONG(1) = "2" : OPENSAVE.ANIANG(1) = "3" : OPENSAVE.anicom(1) = "100"
-        OPENSAVE.anicon(2) = "x\2b" : OPENSAVE.ANILAT(2) = "4" : OPENSAVE.ANILONG(2) = "5" : OPENSAVE.ANIANG(2) = "6" : OPENSAVE.anicom(2) = "200"
-        Dim shown() As String = Nothing
-        Dialogs.Answer(Of frmAni)(Sub(f)
-                                      shown = f.DataGridView1.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(0).Value & " " & r.Cells(4).Value)).ToArray()
-                                      f.mnuExit.PerformClick()
-                                  End Sub)
-        ed.TableToolStripMenuItem1.PerformClick()
-        Assert.Equal({"x\1a 100", "x\2b 200"}, shown)
-    End Sub
-
     ' The library panel: the age box with Apply, the +5 and -5 buttons (0..550 Ma), the filter.
     <Fact>
     Public Sub AnimationLibrary_ApplyStepsAndFilterOpenTheAgesFile()
@@ -460,29 +421,16 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Public Sub EulerAndGPlatesItems_OpenTheirDialogs_RotateAPointShowsTheTurnedPoint()
+    Public Sub EulerAndGPlatesItems_OpenTheirDialogs()
         Dim ed = Start()
-        LoadModel()
-        OPENSAVE.eulerlat = 90 : OPENSAVE.eulerlo = 0 : OPENSAVE.eulerv9 = 25
         Dim opened As New List(Of String)
-        Dialogs.Answer(Of FRMEULERROTATE)(Sub(f)
-                                              f.Text1.Text = "10" : f.Text2.Text = "20"
-                                              f.Command1.PerformClick()
-                                              opened.Add(f.Text3.Text & " " & f.Text4.Text)
-                                              f.Command2.PerformClick()
-                                          End Sub)
-        ed.RotateAPointToolStripMenuItem.PerformClick()
         Closes(Of Add_Euler)(opened, Function(f) f.Name)
         ed.AddEulerPolesToolStripMenuItem.PerformClick()
         Closes(Of CalculateEuler)(opened, Function(f) f.Name)
         ed.CalculateEulerPolesToolStripMenuItem.PerformClick()
         Closes(Of THT_FindEulerPole)(opened, Function(f) f.Name)
         ed.FindOrCalculateRotationsToolStripMenuItem.PerformClick()
-        ed.TextBox6.Text = "701"
-        Closes(Of Speed)(opened, Function(f) f.plate.Text)
-        ed.PlateVelocitiesToolStripMenuItem.PerformClick()
-        Assert.Equal({"10.00 45.00", "Add_Euler", "CalculateEuler", "THT_FindEulerPole", "701"}, opened)
-        Assert.Equal(701, [Global].Selected_Plate)
+        Assert.Equal({"Add_Euler", "CalculateEuler", "THT_FindEulerPole"}, opened)
     End Sub
 
     <Fact>

@@ -42,6 +42,15 @@ Public Class ReconstructionTests
         Return Enumerable.Range(1, OPENSAVE.lenani).Select(Function(i) String.Join(" ", OPENSAVE.anicon(i), OPENSAVE.ANILAT(i), OPENSAVE.ANILONG(i), OPENSAVE.ANIANG(i), OPENSAVE.anicom(i))).ToArray()
     End Function
 
+    ' Runs job on the animation table as the main window's Animation > Table opens it, then closes it.
+    Private Shared Sub InAnimationTable(ByVal job As Action(Of frmAni))
+        Dialogs.Answer(Of frmAni)(Sub(a)
+                                      job(a)
+                                      a.Close()
+                                  End Sub)
+        GMAP2015.My.MyProject.Forms.frmEditor.TableToolStripMenuItem1.PerformClick()
+    End Sub
+
     <Fact>
     Public Sub VgpReconstruct_TakesTheVgpToTheChosenGeographicPole()
         LoadOutline()
@@ -62,11 +71,13 @@ Public Class ReconstructionTests
     <Fact>
     Public Sub GPlatesExport_WritesEveryRowAsARotLine()
         LoadAnimation()
-        Dialogs.Answer(Of frmAniToGplates)(Sub(f)
-                                               f.Text1.Text = "701" : f.Text3.Text = tmp
-                                               f.Command2.PerformClick()
-                                           End Sub)
-        Call New frmAni().mnuPlatess_Click(Nothing, Nothing)
+        InAnimationTable(Sub(a)
+                             Dialogs.Answer(Of frmAniToGplates)(Sub(f)
+                                                                    f.Text1.Text = "701" : f.Text3.Text = tmp
+                                                                    f.Command2.PerformClick()
+                                                                End Sub)
+                             a.mnuPlatess.PerformClick()
+                         End Sub)
 
         MRotFile.Open(tmp, MRotFile.Parlen)
         Assert.Equal(2, MRotFile.Parlen)
@@ -84,11 +95,13 @@ Public Class ReconstructionTests
     Public Sub AddEulerToAllRows_ComposesEachRowWithTheRotation()
         LoadAnimation()
         Dim before = Rows()
-        Dialogs.Answer(Of frmAddEul)(Sub(f)
-                                         f.Text1.Text = "60" : f.Text2.Text = "-30" : f.Text3.Text = "15"
-                                         f.Command2.PerformClick()
-                                     End Sub)
-        Call New frmAni().mnuAddEul_Click(Nothing, Nothing)
+        InAnimationTable(Sub(a)
+                             Dialogs.Answer(Of frmAddEul)(Sub(f)
+                                                              f.Text1.Text = "60" : f.Text2.Text = "-30" : f.Text3.Text = "15"
+                                                              f.Command2.PerformClick()
+                                                          End Sub)
+                             a.mnuAddEul.PerformClick()
+                         End Sub)
 
         Assert.Equal({60.0, -30.0, 15.0}, {OPENSAVE.addlat, OPENSAVE.addlong, OPENSAVE.addang})
         For i = 1 To 2
@@ -115,12 +128,12 @@ Public Class ReconstructionTests
         Dialogs.Answer(Of frmNS)(Sub(f) f.Command1.PerformClick())
         ed.CalculateGPlatesRotationFileFromVGPsToolStripMenuItem.PerformClick()
         Dialogs.Answer(Of frmAddEul)(Sub(f) f.Command1.PerformClick())
-        an.mnuAddEul_Click(Nothing, Nothing)
+        an.mnuAddEul.PerformClick()
         Dialogs.Answer(Of frmAniToGplates)(Sub(f)
                                                f.Text1.Text = "701" : f.Text3.Text = tmp
                                                f.Command1.PerformClick()
                                            End Sub)
-        an.mnuPlatess_Click(Nothing, Nothing)
+        an.mnuPlatess.PerformClick()
 
         Assert.Equal(0, Dialogs.Unanswered)
         Assert.Equal(outline0, {OPENSAVE.h(1), OPENSAVE.v(1), OPENSAVE.h(2), OPENSAVE.v(2)})

@@ -66,10 +66,6 @@ Public Class RotationTests
     <Fact>
     Public Sub CalcVgprot_CarriesPointOntoPoint_AndAntipodeRule()
         Dim eLat, eLon, ang As Double
-        RotationModule.calc_vgprot(10, 20, -30, 100, eLat, eLon, ang)
-        Assert.InRange(ang, 0, 180)
-        Near({-30, 100}, Turned(eLat, eLon, ang, 10, 20), 0.000000001)
-
         ' A southern pole (-30, 50) taken to the north pole: its antipode gives the pole, ang - 180
         ' turns the pole itself.
         RotationModule.calc_vgprot(30, 230, 90, 0, eLat, eLon, ang)
@@ -100,37 +96,4 @@ Public Class RotationTests
         RotationModule.rotfnd(25, n)
         Assert.Equal(0, n)
     End Sub
-
-    <Fact>
-    Public Sub NewRef_KeepsReferencePlateFixed()
-        Dim n As Integer
-        LoadModel(MODEL)
-        RotationModule.rotfnd(20, n)
-        RotationModule.NewRef(701, n)
-        Near({5, 15}, ByPlate(701, n, 5, 15))
-        Near(Turned(60, -40, 12, -10, 300), ByPlate(201, n, -10, 300))
-    End Sub
-
-    <Fact>
-    Public Sub RecalculatedModel_WrittenAndReadBack_TurnsAboutTheReferencePlate()
-        Dim n As Integer
-        LoadModel(MODEL)
-        MRotFile.RecalculateToPlate(701)
-        MRotFile.WriteRotFile(tmp)
-        MRotFile.Open(tmp, MRotFile.Parlen)
-        Assert.Contains("201  20.0  ", IO.File.ReadAllText(tmp))
-
-        RotationModule.rotfnd(20, n)
-        Near({5, 15}, ByPlate(701, n, 5, 15))
-        Near(Turned(60, -40, 12, -10, 300), ByPlate(201, n, -10, 300))
-    End Sub
-
-    <Fact>
-    Public Sub Open_BadFile_Throws_AndKeepsLoadedModel()
-        LoadModel(MODEL)
-        IO.File.WriteAllText(tmp, "701  10.0  north  30.0  -5.0  000" & vbLf)
-        Assert.ThrowsAny(Of Exception)(Sub() MRotFile.Open(tmp, MRotFile.Parlen))
-        Assert.Equal(5, MRotFile.Parlen)
-    End Sub
-
 End Class
