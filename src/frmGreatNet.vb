@@ -306,4 +306,8 @@ Public Class frmGreatNet
 
     End Sub
 
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        Close()
+    End Sub
+
 End Class
