@@ -949,6 +949,21 @@ Friend Class frmGlobalAPW
 
     End Sub
 
+    ' Loads the rotation model the window rotates with, as the main window's start does.
+    Private Sub mnuGlob_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuGlob.Click
+        Try
+            CmDialog1Open.Filter = "GPlates Rotation File (*.rot)|*.rot"
+            CmDialog1Open.FilterIndex = 1
+            CmDialog1Open.FileName = "*.rot"
+            If CmDialog1Open.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
+            DefaultRotFile = CmDialog1Open.FileName
+            MRotFile.Open(DefaultRotFile, MRotFile.Parlen)
+            Me.Text = "Ref Frame File:" + DefaultRotFile
+        Catch
+            MsgBox("Something went wrong reading the file", MsgBoxStyle.Critical, "Check File Format")
+        End Try
+    End Sub
+
     Public Sub mnuExit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuexit.Click
         Me.Close()
     End Sub

@@ -70,13 +70,23 @@ Public Class GlobalApwTests
     End Function
 
     <Fact>
-    Public Sub Calculate_RotatesEachSourceFile_WritesPlateCombinedFilesAndTable()
+    Public Sub LoadRotationFile_ThenCalculate_RotatesEachSourceFile_WritesPlateCombinedFilesAndTable()
+        ' A model that turns nothing is loaded; File > Load Rotation File brings back the test's model.
+        Dim model = [Global].DefaultRotFile
+        [Global].DefaultRotFile = Path.Combine(data, "still.rot")
+        IO.File.WriteAllText([Global].DefaultRotFile, "101 0.0 90.0 0.0 0.0 701" & vbLf & "101 50.0 90.0 0.0 0.0 701")
+        MRotFile.Open([Global].DefaultRotFile, MRotFile.Parlen)
+        Dim caption As String = ""
         Dim g = InGlobalApw(Sub(f)
+                                Dialogs.AnswerFile(model)
+                                f.mnuGlob.PerformClick()
+                                caption = f.Text
                                 f.Command4.PerformClick()
                                 WriteSources(f, {0, 0, 5, 0, 20, 60, 20, 1, 1, 50})
                                 f.Command1.PerformClick()
                             End Sub)
         Assert.Equal(0, Dialogs.Unanswered)
+        Assert.Equal("Ref Frame File:" & model, caption)
         ' ROG2008: 3 Laurussian plates (101 with two poles), 10 Gondwanan; all in the world file.
         Assert.Equal({4, 10, 14, 2}, {Records("Laurussia_vs_701.vgp"), Records("Gondwana_vs_701.vgp"), Records("World_vs_701.vgp"), Records("101_vs_701.vgp")})
         Assert.Equal(data & "\system\APW\World_vs_701.vgp", OPENSAVE.filevgp)
