@@ -31,8 +31,6 @@
 	Public WithEvents Option3 As System.Windows.Forms.RadioButton
 	Public WithEvents Label1 As System.Windows.Forms.Label
 	Public WithEvents Text1 As System.Windows.Forms.TextBox
-	Public WithEvents Label2 As System.Windows.Forms.Label
-	Public WithEvents Text2 As System.Windows.Forms.TextBox
 	Public WithEvents Frame3 As System.Windows.Forms.GroupBox
 	Public WithEvents Label3 As System.Windows.Forms.Label
 	Public WithEvents Label4 As System.Windows.Forms.Label
@@ -64,8 +62,6 @@
 		Me.Option3 = New System.Windows.Forms.RadioButton
 		Me.Label1 = New System.Windows.Forms.Label
 		Me.Text1 = New System.Windows.Forms.TextBox
-		Me.Label2 = New System.Windows.Forms.Label
-		Me.Text2 = New System.Windows.Forms.TextBox
 		Me.Frame3 = New System.Windows.Forms.GroupBox
 		Me.Label3 = New System.Windows.Forms.Label
 		Me.Label4 = New System.Windows.Forms.Label
@@ -152,16 +148,6 @@
 		Me.Text1.Text = ""
 		Me.Text1.TabIndex = 13
 		Me.Text1.Name = "Text1"
-		Me.Label2.Text = "Line width"
-		Me.Label2.Location = New System.Drawing.Point(244, 156)
-		Me.Label2.Size = New System.Drawing.Size(100, 17)
-		Me.Label2.TabIndex = 14
-		Me.Label2.Name = "Label2"
-		Me.Text2.Location = New System.Drawing.Point(350, 152)
-		Me.Text2.Size = New System.Drawing.Size(60, 20)
-		Me.Text2.Text = ""
-		Me.Text2.TabIndex = 15
-		Me.Text2.Name = "Text2"
 		Me.Frame3.Text = "Colours (click to change)"
 		Me.Frame3.Location = New System.Drawing.Point(12, 216)
 		Me.Frame3.Size = New System.Drawing.Size(446, 74)
@@ -242,8 +228,6 @@
 		Me.Controls.Add(Me.Frame2)
 		Me.Controls.Add(Me.Label1)
 		Me.Controls.Add(Me.Text1)
-		Me.Controls.Add(Me.Label2)
-		Me.Controls.Add(Me.Text2)
 		Me.Controls.Add(Me.Frame3)
 		Me.Controls.Add(Me.Command2)
 		Me.Controls.Add(Me.Command1)

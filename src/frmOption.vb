@@ -25,7 +25,6 @@ Friend Class frmOption
 		Option2.Checked = (draw_age = "s")
 		Option3.Checked = (draw_age <> "y" And draw_age <> "s")
 		Text1.Text = maxalfa
-		Text2.Text = lineW
 		Command3.BackColor = ColorTranslator.FromOle(cred)
 		Command4.BackColor = ColorTranslator.FromOle(nred)
 		Command5.BackColor = ColorTranslator.FromOle(vred)
@@ -59,7 +58,6 @@ Friend Class frmOption
 			draw_age = "n"
 		End If
 		maxalfa = Val(Text1.Text)
-		lineW = Val(Text2.Text)
 		cred = ColorTranslator.ToOle(Command3.BackColor)
 		nred = ColorTranslator.ToOle(Command4.BackColor)
 		vred = ColorTranslator.ToOle(Command5.BackColor)
