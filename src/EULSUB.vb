@@ -280,7 +280,7 @@ Module EULSUB
             If p1 >= 1 Then p1 = 0.9999
             If p1 <= -1 Then p1 = -0.999
             p1 = Math.Atan(p1 / Math.Sqrt(1 - (p1 * p1))) / PIE
-            p2 = rot_old
+            p2 = rot_old / PIE
             EROT(i) = 0.8 * Math.Sqrt(p1 * p1 + p2 * p2)
             p1 = altalfa_old / PIE
             p2 = 2 * rot_old / (1 + 3 * Math.Cos(p_a) * Math.Cos(p_a))

@@ -214,7 +214,7 @@ Public Class GlobalPMDbase
         ' and 4000, a pole aged 250 to 300 passes. The remanence clause in strSQL goes last; it is
         ' Nothing until a mode is picked, and it then adds nothing.
         BindingSource1.Filter = "Demagcode >=" & Demagcode & " AND LOMAGAGE >=" & LOMAGAGE & " AND HIMAGAGE <=" & HiMAGAGE & " AND CONTINENT LIKE" & keystring & _
-        " AND PLACE LIKE" & Place & " AND Authors LIKE" & Author & strSQL
+        " AND PLACE LIKE" & Place & " AND Authors LIKE" & Author & " AND Year >=" & Val(TextBox8.Text) & strSQL
         ' The copy follows this order, so slot 1 of vgp gets the pole with the lowest LOMAGAGE.
         BindingSource1.Sort = "LOMAGAGE ASC"
         ' The grid starts on PmoutBindingSource, so it shows the filter only after this switch.

@@ -191,9 +191,9 @@ Module OPENSAVE
 
             fnum = FreeFile()
 
-            ' merge = "y" (Continent > Merge) appends after the loaded outline, as open_vgp does;
-            ' it holds for this one read.
-            If merge = "y" Then Lenrec = lencon + 1 Else Lenrec = 1
+            ' merge = "y" (Continent > Merge) appends after the loaded outline, as open_vgp does,
+            ' behind a pen-up point (h = 501, v = 99); it holds for this one read.
+            If merge = "y" Then h(lencon + 1) = 501 : v(lencon + 1) = 99 : Lenrec = lencon + 2 Else Lenrec = 1
             merge = ""
 
             FileOpen(fnum, filename, OpenMode.Random, , , 8)

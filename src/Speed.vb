@@ -564,7 +564,7 @@ Partial Friend Class Speed
 
             ' The result for the interval from slot j to slot j+1 is stored at j+1. The table and
             ' Draw_XY both read it from there.
-            stageangle(j + 1) = apwspeed
+            stageangle(j + 1) = apwspeed * flipflop
             ' Negating the j-th total rotation and passing it with the (j+1)-th lets adder return
             ' the stage rotation for that interval as rlat, rlon and Angle_Diff.
             modangle = angleD(j) * -1

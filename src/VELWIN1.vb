@@ -120,10 +120,10 @@ Module VELWIN1
                 drift(iv) = (y5(iv) - (y5(iv + 1)))
 
 
-                ' A difference beyond half a turn is folded back toward zero: 350 becomes 10 and
-                ' -350 becomes -10.
-                If (drift(iv) < -180) Then drift(iv) = (360 + drift(iv)) * -1
-                If (drift(iv) > 180) Then drift(iv) = 360 - drift(iv)
+                ' A difference beyond half a turn is folded by a whole turn: 350 becomes -10 and
+                ' -350 becomes 10.
+                If (drift(iv) < -180) Then drift(iv) = drift(iv) + 360
+                If (drift(iv) > 180) Then drift(iv) = drift(iv) - 360
 
                 drift(iv) = drift(iv) / paleo_lat
 

@@ -244,6 +244,7 @@ Partial Public Class frmEditor
             ' merge = "y" tells open_vgp to add to the loaded VGPs; the library path passes ""
             ' instead.
             open_vgp(filevgp, merge)
+            merge = ""
         Catch
         End Try
     End Sub

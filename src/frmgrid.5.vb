@@ -174,7 +174,7 @@ Partial Friend Class frmgrid
 
 
     ''' <summary>
-    ''' Each .gsl record has 14 fields. Field 1 becomes the name, fields 5 to 7 fill vgp rows 1 to
+    ''' Each .gsl record has 14 fields. Field 1 becomes the name, fields 6 to 8 fill vgp rows 1 to
     ''' 3, and the others are discarded. Records are stored from index 1.
     ''' </summary>
     Private Sub IAPDToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IAPDToolStripMenuItem.Click
@@ -203,10 +203,10 @@ Partial Friend Class frmgrid
             Input(1, dummy)
             Input(1, dummy)
             Input(1, dummy)
+            Input(1, dummy)
             Input(1, OPENSAVE.vgp(1, t))
             Input(1, OPENSAVE.vgp(2, t))
             Input(1, OPENSAVE.vgp(3, t))
-            Input(1, dummy)
             Input(1, dummy)
             Input(1, dummy)
             Input(1, dummy)

@@ -69,12 +69,12 @@ Partial Class frmgrid
                         gp(ivgp) = linename & " StDev age=" & Str(dpp) & " MAD=" & Str(dp)
                         vgp(1, ivgp) = plateA
                         vgp(2, ivgp) = dpp
-                        If nstage > 5 Then
-                            sage = 5
+                        If nstage > 15 Then
+                            sage = 15
                         ElseIf nstage > 10 Then
                             sage = 10
-                        ElseIf nstage > 15 Then
-                            sage = 15
+                        ElseIf nstage > 5 Then
+                            sage = 5
                         End If
                         vgp(3, ivgp) = sage
                         vgp(4, ivgp) = paleolat

@@ -36,11 +36,11 @@ Public Class DatabaseTests
     <Fact>
     Sub GlobalDatabase_LoadFilterAndCopyToVgp()
         MakeDb("Gobal2003_OneTable.sqlite",
-            "CREATE TABLE pmout (ID INTEGER, Demagcode REAL, LOMAGAGE REAL, HIMAGAGE REAL, CONTINENT TEXT, Place TEXT, Authors TEXT, Rocktype TEXT, Dec REAL, Inc REAL, ED95 REAL, SLAT REAL, SLONG REAL, PLAT REAL, PLONG REAL)",
-            "INSERT INTO pmout VALUES (?,?,?,?,?,?,?,?,?,?,?,?,?,?,?)",
-            {New Object() {1, 3, 250, 300, "Europe", "Oslo, Norway", "Smith A.", "basalt", 10, 20, 5, 60, 10, 70, 150},
-             New Object() {2, 2, 3800, 4500, "Africa", "Kaapvaal, South Africa", "Jones B.", "gabbro", 30, -40, 8, -26, 28, -10, 20},
-             New Object() {3, 1, 100, 120, "Asia", "Tarim, China", "Li C.", "red beds", 5, 45, DBNull.Value, 40, 80, 75, 190}})
+            "CREATE TABLE pmout (ID INTEGER, Demagcode REAL, LOMAGAGE REAL, HIMAGAGE REAL, CONTINENT TEXT, Place TEXT, Authors TEXT, Rocktype TEXT, Dec REAL, Inc REAL, ED95 REAL, SLAT REAL, SLONG REAL, PLAT REAL, PLONG REAL, Year REAL)",
+            "INSERT INTO pmout VALUES (?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?)",
+            {New Object() {1, 3, 250, 300, "Europe", "Oslo, Norway", "Smith A.", "basalt", 10, 20, 5, 60, 10, 70, 150, 1998},
+             New Object() {2, 2, 3800, 4500, "Africa", "Kaapvaal, South Africa", "Jones B.", "gabbro", 30, -40, 8, -26, 28, -10, 20, 2001},
+             New Object() {3, 1, 100, 120, "Asia", "Tarim, China", "Li C.", "red beds", 5, 45, DBNull.Value, 40, 80, 75, 190, 1985}})
         Tcancel = -1
 
         Dim f As New GlobalPMDbase
@@ -57,6 +57,10 @@ Public Class DatabaseTests
         Assert.Equal({5.0, 45.0, 0.0, 40.0, 80.0, 75.0, 190.0, 0.0, 0.0, 110.0}, Enumerable.Range(1, 10).Select(Function(k) vgp(k, 1)).ToArray())
         Assert.Equal(275.0, vgp(10, 2))
         Assert.Equal("3  Europe [Place: Oslo, Norway] [Rocktype: basalt] [LOW/HIGH MAG AGE: 250/300] [Authors: Smith A.]", gp(2))
+        ' Published since 1990: the Tarim pole of 1985 goes.
+        f.TextBox8.Text = "1990"
+        f.Button2.PerformClick()
+        Assert.Equal(1, f.BindingSource1.Count)
         f.Dispose()
     End Sub
 

@@ -146,16 +146,17 @@ Public Class MainWindowTests
         SetOutline(SQUARE)
         Dialogs.AnswerFile(C97("1b", {{-50, -5}, {501, 99}, {-40, 5.25}}))
         ed.MergeToolStripMenuItem1.PerformClick()
-        Assert.Equal(7, OPENSAVE.lencon)
-        Assert.Equal({10.0F, 10.0F, -50.0F, -5.0F}, {OPENSAVE.h(1), OPENSAVE.v(1), OPENSAVE.h(5), OPENSAVE.v(5)})
+        ' A pen-up point between the two outlines, so no line joins them.
+        Assert.Equal(8, OPENSAVE.lencon)
+        Assert.Equal({10.0F, 10.0F, 501.0F, 99.0F, -50.0F, -5.0F}, {OPENSAVE.h(1), OPENSAVE.v(1), OPENSAVE.h(5), OPENSAVE.v(5), OPENSAVE.h(6), OPENSAVE.v(6)})
 
         Dim f = Path.Combine(data, "data/output/saved.c97")
         Dialogs.AnswerFile(f)
         ed._mnuOpen_1.PerformClick()
-        OPENSAVE.lencon = 0 : OPENSAVE.h(7) = 0
+        OPENSAVE.lencon = 0 : OPENSAVE.h(8) = 0
         OPENSAVE.OpenFile(f)
-        Assert.Equal(7, OPENSAVE.lencon)
-        Assert.Equal({501.0F, -40.0F, 5.25F}, {OPENSAVE.h(6), OPENSAVE.h(7), OPENSAVE.v(7)})
+        Assert.Equal(8, OPENSAVE.lencon)
+        Assert.Equal({501.0F, -40.0F, 5.25F}, {OPENSAVE.h(7), OPENSAVE.h(8), OPENSAVE.v(8)})
     End Sub
 
     <Fact>
@@ -364,6 +365,11 @@ Public Class MainWindowTests
         ed.MergeToolStripMenuItem.PerformClick()
         Assert.Equal(3, OPENSAVE.lenvgp)
         Assert.Equal({60.0, 6.0, -6.0}, {OPENSAVE.vgp(6, 1), OPENSAVE.vgp(6, 2), OPENSAVE.vgp(6, 3)})
+        ' The next Continent > Open replaces the loaded outline.
+        SetOutline(SQUARE)
+        Dialogs.AnswerFile(C97("1c", {{1, 2}, {3, 4}}))
+        ed._mnuOpen_0.PerformClick()
+        Assert.Equal(2, OPENSAVE.lencon)
 
         Dim f = Path.Combine(data, "data/output/saved.vgp")
         Dialogs.AnswerFile(f)

@@ -77,6 +77,8 @@ Public Class TableDialogTests
         Assert.Equal("polref", OPENSAVE.gridmode)
         Near(0, CDbl(Shown()(0)("Rotation")), 0.11)
         Near(0, CDbl(Shown()(0)("Flattening")), 0.11)
+        ' Both in degrees: 0.8 * Sqrt(7.9 ^ 2 + 4 ^ 2), 7.9 being the a95 of 5 at the inclination 50.5.
+        Assert.Equal(7.1, CDbl(Shown()(0)("+/- R")))
     End Sub
 
     <Fact>

@@ -110,7 +110,7 @@ Public Class VelocityTests
 
     <Fact>
     Public Sub Speed_VelocityIsSteppedAndOverlaidWhenRefreshIsOff()
-        Dim names() As String = Nothing, pts() As Double = Nothing
+        Dim names() As String = Nothing, pts() As Double = Nothing, ns() As Double = Nothing
         InSpeed(Sub(f)
                     f.Button1.PerformClick()
                     f.CheckBox3.Checked = False
@@ -118,20 +118,25 @@ Public Class VelocityTests
                     f.Button1.PerformClick()
                     names = f.Chart1.SeriesCollection.Select(Function(x) x.Name).ToArray()
                     pts = Points(f.Chart1.SeriesCollection(1))
+                    f.RadioButton4.Checked = True
+                    f.Button1.PerformClick()
+                    ns = Points(f.Chart1.SeriesCollection(2))
                     f.Button2.PerformClick()
                 End Sub)
         Assert.Equal({"Latitude", "Velocity (cm/yr)"}, names)
         ' Each interval's speed held from its older to its younger age.
         Assert.Equal({20.0, 2.22, 10, 2.22, 10, 1.11}, pts)
+        ' North-South: the point moves south as it gets younger, so the velocity is negative.
+        Assert.Equal({20.0, -2.22, 10, -2.22, 10, -1.11}, ns)
     End Sub
 
     ' Poles seen from the window's reference site 0N 15E at 90 - age/10 degrees, in the direction
-    ' 10 + age/10 east of north: the site's palaeolatitude is age/10 (shown inverted by default) and
-    ' the site turns 1 degree each 10 Ma.
+    ' age/10 - 2.5 east of north: the site's palaeolatitude is age/10 (shown inverted by default) and
+    ' the site turns 1 degree each 10 Ma, across north between 20 and 30 Ma.
     Private Function WriteVgp() As String
         Dim vgp = Path.Combine(data, "path.vgp"), sb As New Text.StringBuilder, r = Math.PI / 180
         For age = 0 To 40 Step 10
-            Dim c = (90 - age / 10) * r, d = (10 + age / 10) * r
+            Dim c = (90 - age / 10) * r, d = (age / 10 - 2.5) * r
             sb.AppendLine("4 pole" & age)
             For Each x As Double In {0, 0, 5, 0, 0, Math.Asin(Math.Sin(c) * Math.Cos(d)) / r, 15 + Math.Atan2(Math.Sin(d) * Math.Sin(c), Math.Cos(c)) / r, 1, 1, age}
                 sb.AppendLine(x.ToString("R", Globalization.CultureInfo.InvariantCulture))
