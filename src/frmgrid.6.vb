@@ -451,7 +451,9 @@ Partial Class frmgrid
     End Sub
 
     Private Sub FitGreatcirclesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FitGreatcirclesToolStripMenuItem.Click
-        frmGreatNet.Show()
+        frmGreatNet.ShowDialog()
+
+        load_grid()
 
     End Sub
 
