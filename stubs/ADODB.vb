@@ -1,7 +1,7 @@
-' Stand-in for the ADO recordset (ADODB.Recordset, COM), which cannot be had here: an in-memory
-' table with only what ShapeModule and the "Read Shapefile" handler use. Fields are appended
-' first, then each AddNew starts a new record that becomes the current one; the field values
-' are read and written on the current record.
+' Stand-in for the ADO recordset (ADODB.Recordset, COM, which Mono on Linux does not have): an
+' in-memory table with only what ShapeModule and the "Read Shapefile" handler use. Fields are
+' appended first, then each AddNew starts a new record that becomes the current one; the field
+' values are read and written on the current record.
 Namespace ADODB
 
     Public Enum DataTypeEnum
@@ -69,36 +69,29 @@ Namespace ADODB
             End Get
         End Property
 
+        ''' <summary>Type is not kept: a value is stored as it is set.</summary>
         Public Sub Append(ByVal Name As String, ByVal Type As DataTypeEnum)
-            If _rs.Rows.Count > 0 Then Throw New InvalidOperationException("Fields are appended before the first record.")
-            _list.Add(New Field(_rs, _list.Count, Name, Type))
+            _list.Add(New Field(_rs, _list.Count, Name))
         End Sub
     End Class
 
     Public Class Field
         Private ReadOnly _rs As Recordset
         Private ReadOnly _index As Integer
-        Private ReadOnly _type As DataTypeEnum
         Public ReadOnly Property Name As String
 
-        Friend Sub New(ByVal rs As Recordset, ByVal index As Integer, ByVal name As String, ByVal type As DataTypeEnum)
+        Friend Sub New(ByVal rs As Recordset, ByVal index As Integer, ByVal name As String)
             _rs = rs
             _index = index
             Me.Name = name
-            _type = type
         End Sub
 
-        ' The value in the current record, converted to the field's type when set.
+        ' The value in the current record.
         Public Property Value As Object
             Get
                 Return _rs.Rows(_rs.Position)(_index)
             End Get
             Set(ByVal value As Object)
-                Select Case _type
-                    Case DataTypeEnum.adInteger : value = CInt(value)
-                    Case DataTypeEnum.adDouble : value = CDbl(value)
-                    Case DataTypeEnum.adVarWChar : value = CStr(value)
-                End Select
                 _rs.Rows(_rs.Position)(_index) = value
             End Set
         End Property

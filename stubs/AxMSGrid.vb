@@ -1,6 +1,5 @@
 ' Stand-in for the MSFlexGrid ActiveX wrapper (AxMSGrid): only the event-args type the VGP table names.
 Namespace AxMSGrid
     Public Class GridEvents_KeyPressEvent
-        Public keyAscii As Short
     End Class
 End Namespace

@@ -1,8 +1,8 @@
-' Stand-in for the commercial chart control dotnetCHARTING.WinForms (Chart1 in Speed and AFRMVEL_velwin):
-' the option classes the two designers set, series drawn as lines, splines or markers in each chart
-' area's axis range (the areas stacked), and the chart's picture as a one-page PDF written with PDFsharp
-' (SaveDotNetcharting in OPENSAVE). Options that only the designers set are kept and have no effect on
-' the drawing.
+' Stand-in for the commercial chart control dotnetCHARTING.WinForms (Chart1 in Speed, AFRMVEL_velwin,
+' GraphHistograms, GraphicsLatitude and frmCumAPW): series drawn as lines, splines or markers in each
+' chart area's axis range (the areas stacked) with the titles and axis labels, and the chart's picture
+' as a one-page PDF written with PDFsharp (SaveDotNetcharting in OPENSAVE). The options that only the
+' designers set are plain properties the drawing ignores.
 Imports System.ComponentModel
 Imports System.Drawing.Drawing2D
 Imports System.IO
@@ -144,7 +144,7 @@ Namespace dotnetCHARTING.WinForms
 
     Public Class Series
         Public Property Name As String = ""
-        ''' <summary>Nothing: the chart area's, then the chart's default series type.</summary>
+        ''' <summary>Set on DefaultSeries: the chart area's, else the chart's, else Line.</summary>
         Public Property [Type] As SeriesType?
         Public Property Elements As New List(Of Element)
         Public Property DefaultElement As New Element
@@ -174,7 +174,6 @@ Namespace dotnetCHARTING.WinForms
         ''' <summary>Nothing: taken from the data.</summary>
         Public Property Minimum As Double?
         Public Property Maximum As Double?
-        ''' <summary>Spacing of the unlabelled ticks; 0 for none.</summary>
         Public Property MinorInterval As Double
         Public Property DefaultTick As New Tick
         Public Property ZeroTick As New Tick
@@ -230,8 +229,6 @@ Namespace dotnetCHARTING.WinForms
         Inherits UserControl
         Implements ISupportInitialize
 
-        Private Shared ReadOnly Palette As Color() = {Color.Blue, Color.Red, Color.Green, Color.DarkOrange, Color.Purple, Color.Teal, Color.Brown, Color.Magenta}
-
         Public Property ChartArea As New ChartArea
         Public Property ExtraChartAreas As New List(Of ChartArea)
         Public Property DefaultSeries As New Series
@@ -266,22 +263,16 @@ Namespace dotnetCHARTING.WinForms
             End Get
         End Property
 
-        Public Property XAxis As Axis
+        Public ReadOnly Property XAxis As Axis
             Get
                 Return ChartArea.XAxis
             End Get
-            Set(ByVal value As Axis)
-                ChartArea.XAxis = value
-            End Set
         End Property
 
-        Public Property YAxis As Axis
+        Public ReadOnly Property YAxis As Axis
             Get
                 Return ChartArea.YAxis
             End Get
-            Set(ByVal value As Axis)
-                ChartArea.YAxis = value
-            End Set
         End Property
 
         Public Sub RefreshChart()
@@ -314,7 +305,7 @@ Namespace dotnetCHARTING.WinForms
 
         Private Sub DrawChart(ByVal g As Graphics, ByVal r As Rectangle)
             g.SmoothingMode = SmoothingMode.AntiAlias
-            g.Clear(If(Background.Color.IsEmpty, Color.White, Background.Color))
+            g.Clear(Color.White)
             Dim centred As New StringFormat With {.Alignment = StringAlignment.Center, .LineAlignment = StringAlignment.Center}
             If Title <> "" Then
                 Using f As New Font(Font.FontFamily, Font.Size + 2, FontStyle.Bold)
@@ -333,7 +324,7 @@ Namespace dotnetCHARTING.WinForms
         End Sub
 
         Private Sub DrawArea(ByVal g As Graphics, ByVal a As ChartArea, ByVal r As Rectangle, ByVal centred As StringFormat)
-            Dim f As Font = If(a.Label.Font, Font)
+            Dim f As Font = Font
             Dim lh As Integer = CInt(g.MeasureString("0", f).Height)
             Dim top As Integer = r.Top + 4
             If a.Title <> "" Then
@@ -352,46 +343,17 @@ Namespace dotnetCHARTING.WinForms
             Dim px = Function(x As Double) CSng(Math.Max(-100000.0, Math.Min(100000.0, plot.Left + (x - x0) / (x1 - x0) * plot.Width)))
             Dim py = Function(y As Double) CSng(Math.Max(-100000.0, Math.Min(100000.0, plot.Bottom - (y - y0) / (y1 - y0) * plot.Height)))
 
-            If Not a.Background.Color.IsEmpty Then
-                Using b As New SolidBrush(a.Background.Color)
-                    g.FillRectangle(b, plot)
-                End Using
-            End If
-            ' Gridlines with labelled values, the unlabelled minor ticks, and the zero line.
+            ' Gridlines with labelled values.
             Dim xs As Double = NiceStep(x1 - x0, Math.Max(plot.Width \ 80, 2)), ys As Double = NiceStep(y1 - y0, Math.Max(plot.Height \ 40, 2))
-            Using grid As New Pen(OrEmpty(a.XAxis.DefaultTick.GridLine.Color, Color.LightGray)), ygrid As New Pen(OrEmpty(a.YAxis.DefaultTick.GridLine.Color, Color.LightGray))
-                For Each v As Double In Ticks(x0, x1, xs)
-                    g.DrawLine(grid, px(v), plot.Top, px(v), plot.Bottom)
-                    g.DrawString(v.ToString("0.###"), f, Brushes.Black, px(v), plot.Bottom + 3 + lh \ 2, centred)
-                Next
-                For Each v As Double In Ticks(y0, y1, ys)
-                    g.DrawLine(ygrid, plot.Left, py(v), plot.Right, py(v))
-                    g.DrawString(v.ToString("0.###"), f, Brushes.Black, New RectangleF(r.Left + lh + 2, py(v) - lh, plot.Left - r.Left - lh - 6, 2 * lh), New StringFormat With {.Alignment = StringAlignment.Far, .LineAlignment = StringAlignment.Center})
-                Next
-            End Using
-            If a.XAxis.MinorInterval > 0 AndAlso (x1 - x0) / a.XAxis.MinorInterval <= 500 Then
-                For Each v As Double In Ticks(x0, x1, a.XAxis.MinorInterval)
-                    g.DrawLine(Pens.Gray, px(v), plot.Bottom, px(v), plot.Bottom - 3)
-                Next
-            End If
-            If a.YAxis.MinorInterval > 0 AndAlso (y1 - y0) / a.YAxis.MinorInterval <= 500 Then
-                For Each v As Double In Ticks(y0, y1, a.YAxis.MinorInterval)
-                    g.DrawLine(Pens.Gray, plot.Left, py(v), plot.Left + 3, py(v))
-                Next
-            End If
-            If x0 < 0 AndAlso x1 > 0 AndAlso Not a.XAxis.ZeroTick.GridLine.Color.IsEmpty Then
-                Using p As New Pen(a.XAxis.ZeroTick.GridLine.Color)
-                    g.DrawLine(p, px(0), plot.Top, px(0), plot.Bottom)
-                End Using
-            End If
-            If y0 < 0 AndAlso y1 > 0 AndAlso Not a.YAxis.ZeroTick.GridLine.Color.IsEmpty Then
-                Using p As New Pen(a.YAxis.ZeroTick.GridLine.Color)
-                    g.DrawLine(p, plot.Left, py(0), plot.Right, py(0))
-                End Using
-            End If
-            Using p As New Pen(OrEmpty(a.Line.Color, Color.Gray))
-                g.DrawRectangle(p, plot)
-            End Using
+            For Each v As Double In Ticks(x0, x1, xs)
+                g.DrawLine(Pens.LightGray, px(v), plot.Top, px(v), plot.Bottom)
+                g.DrawString(v.ToString("0.###"), f, Brushes.Black, px(v), plot.Bottom + 3 + lh \ 2, centred)
+            Next
+            For Each v As Double In Ticks(y0, y1, ys)
+                g.DrawLine(Pens.LightGray, plot.Left, py(v), plot.Right, py(v))
+                g.DrawString(v.ToString("0.###"), f, Brushes.Black, New RectangleF(r.Left + lh + 2, py(v) - lh, plot.Left - r.Left - lh - 6, 2 * lh), New StringFormat With {.Alignment = StringAlignment.Far, .LineAlignment = StringAlignment.Center})
+            Next
+            g.DrawRectangle(Pens.Gray, plot)
 
             ' Axis label texts: the X label under the values, the Y label turned along the axis.
             g.DrawString(a.XAxis.Label.Text, f, Brushes.Black, New RectangleF(plot.Left, plot.Bottom + lh + 4, plot.Width, lh), centred)
@@ -401,17 +363,15 @@ Namespace dotnetCHARTING.WinForms
             g.DrawString(a.YAxis.Label.Text, f, Brushes.Black, 0, 0, centred)
             g.Restore(state)
 
-            ' The series, clipped to the plot, and a legend of the named ones.
+            ' The series, clipped to the plot.
             g.SetClip(plot)
-            Dim legendY As Single = plot.Top + 4
-            For i As Integer = 0 To a.SeriesCollection.Count - 1
-                Dim s As Series = a.SeriesCollection(i)
-                Dim c As Color = OrEmpty(s.DefaultElement.Color, Palette(i Mod Palette.Length))
+            For Each s As Series In a.SeriesCollection
+                Dim c As Color = If(s.DefaultElement.Color.IsEmpty, Color.Blue, s.DefaultElement.Color)
                 Dim pts As New List(Of PointF)
                 For Each el As Element In s.Elements
                     If Not Double.IsNaN(el.XValue) AndAlso Not Double.IsNaN(el.YValue) Then pts.Add(New PointF(px(el.XValue), py(el.YValue)))
                 Next
-                Dim st As SeriesType = If(s.Type, If(a.DefaultSeries.Type, If(DefaultSeries.Type, SeriesType.Line)))
+                Dim st As SeriesType = If(a.DefaultSeries.Type, If(DefaultSeries.Type, SeriesType.Line))
                 Using p As New Pen(c, 1.5F), b As New SolidBrush(c)
                     If st = SeriesType.Marker Then
                         For Each pt As PointF In pts
@@ -421,12 +381,6 @@ Namespace dotnetCHARTING.WinForms
                         g.DrawCurve(p, pts.ToArray())
                     ElseIf pts.Count > 1 Then
                         g.DrawLines(p, pts.ToArray())
-                    End If
-                    If s.Name <> "" AndAlso a.LegendBox.Visible Then
-                        Dim tw As Single = g.MeasureString(s.Name, f).Width
-                        g.FillRectangle(b, plot.Right - tw - 20, legendY + lh \ 2 - 2, 10, 4)
-                        g.DrawString(s.Name, f, Brushes.Black, plot.Right - tw - 6, legendY)
-                        legendY += lh
                     End If
                 End Using
             Next
@@ -467,10 +421,6 @@ Namespace dotnetCHARTING.WinForms
                 Yield If(Math.Abs(k * stepSize) < stepSize * 0.000000001, 0, k * stepSize)
                 k += 1
             End While
-        End Function
-
-        Private Shared Function OrEmpty(ByVal c As Color, ByVal fallback As Color) As Color
-            Return If(c.IsEmpty, fallback, c)
         End Function
 
         ''' <summary>A one-page PDF whose page (w x h points) shows the bitmap.</summary>

@@ -22,28 +22,25 @@ Namespace MetaDrawLib
 End Namespace
 
 Namespace AxMetaDrawLib
+    ''' <summary>button is 1 while the left button is down (callers read only that bit); x, y in pixels.</summary>
     Public Class _DMetaDrawEvents_MouseDownEvent
-        Public button, shift As Short
+        Public button As Short
         Public x, y As Single
-        Public Sub New(ByVal button As Short, ByVal shift As Short, ByVal x As Single, ByVal y As Single)
-            Me.button = button : Me.shift = shift : Me.x = x : Me.y = y
+        Public Sub New(ByVal e As MouseEventArgs)
+            If (e.Button And MouseButtons.Left) <> 0 Then button = 1
+            x = e.X : y = e.Y
         End Sub
     End Class
 
     Public Class _DMetaDrawEvents_MouseMoveEvent
-        Public button, shift As Short
-        Public x, y As Single
-        Public Sub New(ByVal button As Short, ByVal shift As Short, ByVal x As Single, ByVal y As Single)
-            Me.button = button : Me.shift = shift : Me.x = x : Me.y = y
+        Inherits _DMetaDrawEvents_MouseDownEvent
+        Public Sub New(ByVal e As MouseEventArgs)
+            MyBase.New(e)
         End Sub
     End Class
 
+    ''' <summary>Only for the (empty) handler's signature; the event is not raised.</summary>
     Public Class _DMetaDrawEvents_MouseUpEvent
-        Public button, shift As Short
-        Public x, y As Single
-        Public Sub New(ByVal button As Short, ByVal shift As Short, ByVal x As Single, ByVal y As Single)
-            Me.button = button : Me.shift = shift : Me.x = x : Me.y = y
-        End Sub
     End Class
 
     Public Class AxMetaDraw
@@ -69,10 +66,10 @@ Namespace AxMetaDrawLib
         Private _ctlText As String = ""
         Private _redraw As Boolean = True
         Private _mousePointer As MetaDrawLib.C_MousePointer = MetaDrawLib.C_MousePointer.mdArrow
-        Private _picXOfs, _picYOfs As Single
 
         Public Event MouseDownEvent(ByVal sender As Object, ByVal e As _DMetaDrawEvents_MouseDownEvent)
         Public Event MouseMoveEvent(ByVal sender As Object, ByVal e As _DMetaDrawEvents_MouseMoveEvent)
+        ' Only for the handlers' signatures (their handlers are empty); neither is raised.
         Public Event MouseUpEvent(ByVal sender As Object, ByVal e As _DMetaDrawEvents_MouseUpEvent)
         Public Shadows Event Scroll As EventHandler
 
@@ -84,6 +81,9 @@ Namespace AxMetaDrawLib
         ''' <summary>Zoomed picture size in twips; 0 means OrigWidth/OrigHeight (no zoom).</summary>
         Public Property PicXSize As Single
         Public Property PicYSize As Single
+        ''' <summary>Scroll offsets of the zoomed picture in twips; the frmEditor zoom sets them with Redraw off.</summary>
+        Public Property PicXOfs As Single
+        Public Property PicYOfs As Single
         Public Property OcxState As AxHost.State
 
         Public Sub New()
@@ -96,30 +96,6 @@ Namespace AxMetaDrawLib
 
         Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
-
-        Public Property PicXOfs As Single
-            Get
-                Return _picXOfs
-            End Get
-            Set(ByVal value As Single)
-                If value = _picXOfs Then Return
-                _picXOfs = value
-                RaiseEvent Scroll(Me, EventArgs.Empty)
-                Refresh2()
-            End Set
-        End Property
-
-        Public Property PicYOfs As Single
-            Get
-                Return _picYOfs
-            End Get
-            Set(ByVal value As Single)
-                If value = _picYOfs Then Return
-                _picYOfs = value
-                RaiseEvent Scroll(Me, EventArgs.Empty)
-                Refresh2()
-            End Set
-        End Property
 
         Public Property Redraw As Boolean
             Get
@@ -241,7 +217,7 @@ Namespace AxMetaDrawLib
             Dim oh As Single = If(OrigHeight > 0, OrigHeight, CSng(Support.PixelsToTwipsY(Height)))
             Dim sx As Single = If(PicXSize > 0, PicXSize, ow) / ow
             Dim sy As Single = If(PicYSize > 0, PicYSize, oh) / oh
-            Return New PointF((p.X * sx - _picXOfs) / Support.TwipsPerPixelX, (p.Y * sy - _picYOfs) / Support.TwipsPerPixelY)
+            Return New PointF((p.X * sx - PicXOfs) / Support.TwipsPerPixelX, (p.Y * sy - PicYOfs) / Support.TwipsPerPixelY)
         End Function
 
         Private Sub Render(ByVal g As Graphics)
@@ -314,28 +290,14 @@ Namespace AxMetaDrawLib
             End Using
         End Sub
 
-        Private Shared Function VbButton(ByVal b As MouseButtons) As Short
-            Return CShort(If((b And MouseButtons.Left) <> 0, 1, 0) Or If((b And MouseButtons.Right) <> 0, 2, 0) Or If((b And MouseButtons.Middle) <> 0, 4, 0))
-        End Function
-
-        Private Shared Function VbShift() As Short
-            Dim k As Keys = Control.ModifierKeys
-            Return CShort(If((k And Keys.Shift) <> 0, 1, 0) Or If((k And Keys.Control) <> 0, 2, 0) Or If((k And Keys.Alt) <> 0, 4, 0))
-        End Function
-
         Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
             MyBase.OnMouseDown(e)
-            RaiseEvent MouseDownEvent(Me, New _DMetaDrawEvents_MouseDownEvent(VbButton(e.Button), VbShift(), e.X, e.Y))
+            RaiseEvent MouseDownEvent(Me, New _DMetaDrawEvents_MouseDownEvent(e))
         End Sub
 
         Protected Overrides Sub OnMouseMove(ByVal e As MouseEventArgs)
             MyBase.OnMouseMove(e)
-            RaiseEvent MouseMoveEvent(Me, New _DMetaDrawEvents_MouseMoveEvent(VbButton(e.Button), VbShift(), e.X, e.Y))
-        End Sub
-
-        Protected Overrides Sub OnMouseUp(ByVal e As MouseEventArgs)
-            MyBase.OnMouseUp(e)
-            RaiseEvent MouseUpEvent(Me, New _DMetaDrawEvents_MouseUpEvent(VbButton(e.Button), VbShift(), e.X, e.Y))
+            RaiseEvent MouseMoveEvent(Me, New _DMetaDrawEvents_MouseMoveEvent(e))
         End Sub
     End Class
 End Namespace

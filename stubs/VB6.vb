@@ -1,5 +1,5 @@
-' Stand-in for Microsoft.VisualBasic.Compatibility.VB6 (the VB6 compatibility library), which is
-' not on these machines: only the members the program uses.
+' Stand-in for Microsoft.VisualBasic.Compatibility.VB6 (the VB6 compatibility library), which
+' Mono on Linux does not have: only the members the program uses.
 Imports System.ComponentModel
 
 Namespace Microsoft.VisualBasic.Compatibility.VB6
@@ -151,13 +151,9 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
             Dim dir As String = folder.Replace("\"c, IO.Path.DirectorySeparatorChar)
             If dir <> "" AndAlso IO.Directory.Exists(dir) Then
                 Dim names As New List(Of String)
-                For Each part As String In filter.Split(";"c)
-                    For Each f As String In IO.Directory.GetFiles(dir)
-                        Dim n As String = IO.Path.GetFileName(f)
-                        If n Like part OrElse n.ToLowerInvariant() Like part.ToLowerInvariant() Then
-                            If Not names.Contains(n) Then names.Add(n)
-                        End If
-                    Next
+                For Each f As String In IO.Directory.GetFiles(dir)
+                    Dim n As String = IO.Path.GetFileName(f)
+                    If n.ToLowerInvariant() Like filter.ToLowerInvariant() Then names.Add(n)
                 Next
                 names.Sort(StringComparer.OrdinalIgnoreCase)
                 Items.AddRange(names.ToArray())
