@@ -13,11 +13,13 @@ Module MRotFile
         Public Comment As String
     End Structure
 
-    ' The loaded model: RotRecs(1..Parlen) in file order, and for each moving plate the indexes of
-    ' its lines, in the same order (read by rotfnd).
+    ' The loaded model: RotRecs(1..Parlen) in file order; its moving plates in ascending order,
+    ' PlateId(1..Nplates); the indexes of plate k's lines, in file order, in
+    ' PlateRec(PlateFirst(k) .. PlateFirst(k + 1) - 1) (read by rotfnd and PlatesId).
     Public Parlen As Integer
     Public RotRecs() As ROTREC
-    Public PlateRecs As New Dictionary(Of Integer, List(Of Integer))
+    Public Nplates As Integer
+    Public PlateId(), PlateFirst(), PlateRec() As Integer
 
     ''' <summary>
     ''' Loads a rotation file and sets nrec (the callers pass Parlen) to its number of lines kept.
@@ -26,43 +28,53 @@ Module MRotFile
     ''' stays.
     ''' </summary>
     Public Sub Open(ByVal fileName As String, ByRef nrec As Integer)
-        Dim recs As New List(Of ROTREC)
+        Dim recs() As ROTREC
         Dim rec As ROTREC
-        Dim nf, k, lineno As Integer
+        Dim nf, n, k, m As Integer
         Dim tline As String
         Dim part() As String
+        Dim x(6) As Double
 
+        ReDim recs(0)
+        n = 0
         nf = FreeFile()
         FileOpen(nf, fileName, OpenMode.Input)
         Try
             Do While Not EOF(nf)
                 tline = LineInput(nf)
-                lineno = lineno + 1
                 rec.Comment = ""
                 k = InStr(tline, "!")
                 If k > 0 Then
                     rec.Comment = Trim(Mid(tline, k + 1))
                     tline = Left(tline, k - 1)
                 End If
-                part = tline.Split(CType(Nothing, Char()), StringSplitOptions.RemoveEmptyEntries)
-                If part.Length = 0 Then Continue Do
-                If part.Length < 6 Then Throw New FormatException(fileName & ", line " & lineno & ": not a rotation line")
-                For k = 0 To 5
-                    If Not IsNumeric(part(k)) Then Throw New FormatException(fileName & ", line " & lineno & ": '" & part(k) & "' is not a number")
+                part = Split(Replace(tline, vbTab, " "), " ")
+                m = 0
+                For k = 0 To UBound(part)
+                    If part(k) <> "" Then
+                        m = m + 1
+                        If m <= 6 Then
+                            If Not IsNumeric(part(k)) Then Throw New FormatException()
+                            x(m) = Val(part(k))
+                        End If
+                    End If
                 Next
-                rec.Moving = Val(part(0))
-                rec.Age = Val(part(1))
-                rec.Lat = Val(part(2))
-                rec.Lon = Val(part(3))
-                rec.Ang = Val(part(4))
-                rec.Fixed = Val(part(5))
-                If rec.Moving <> 999 Then recs.Add(rec)
+                If m > 0 And m < 6 Then Throw New FormatException()
+                If m > 0 Then
+                    rec.Moving = x(1) : rec.Age = x(2) : rec.Lat = x(3)
+                    rec.Lon = x(4) : rec.Ang = x(5) : rec.Fixed = x(6)
+                    If rec.Moving <> 999 Then
+                        n = n + 1
+                        ReDim Preserve recs(n)
+                        recs(n) = rec
+                    End If
+                End If
             Loop
         Finally
             FileClose(nf)
         End Try
-        If recs.Count = 0 Then Throw New FormatException(fileName & ": no rotation lines")
-        keep_model(recs)
+        If n = 0 Then Throw New FormatException(fileName & ": no rotation lines")
+        keep_model(recs, n)
         nrec = Parlen
     End Sub
 
@@ -94,58 +106,125 @@ Module MRotFile
     ''' fixed plate), at each of the model's ages: rotfnd then NewRef. refPlate itself gets a zero
     ''' rotation relative to plate 0 at those ages, so it becomes the frame. Ages at which the model
     ''' does not reach refPlate are left out. refPlate 0 flattens every plate circuit onto plate 0.
+    ''' Each new line keeps the comment of the plate's line at that age, or at an age where the
+    ''' plate has no line of its own, the plate's name (plate_name, which PlatesId lists).
     ''' </summary>
     Public Sub RecalculateToPlate(ByVal refPlate As Integer)
-        Dim ages As New List(Of Double)
-        Dim byplate As New SortedDictionary(Of Integer, List(Of ROTREC))
-        Dim rec As ROTREC
-        Dim i, n As Integer
-        Dim found As Boolean
+        Dim recs() As ROTREC
+        Dim i, n, m As Integer
+        Dim age, nxt As Double
+        Dim found, more As Boolean
 
         If Parlen = 0 Then Exit Sub
+        ReDim recs(0)
+        m = 0
+        ' The model's ages, from the youngest up.
+        age = RotRecs(1).Age
         For i = 1 To Parlen
-            If Not ages.Contains(RotRecs(i).Age) Then ages.Add(RotRecs(i).Age)
+            If RotRecs(i).Age < age Then age = RotRecs(i).Age
         Next
-        ages.Sort()
-        For Each age As Double In ages
+        more = True
+        Do While more
             rotfnd(age, n)
             found = (refPlate = 0)
             For i = 1 To n
                 If PlateA(i) = refPlate Then found = True
             Next
-            If Not found Then Continue For
-            If refPlate <> 0 Then NewRef(refPlate, n)
-            For i = 1 To n
-                rec.Moving = PlateA(i) : rec.Age = age : rec.Fixed = refPlate
-                rec.Lat = RotLat(i) : rec.Lon = RotLong(i) : rec.Ang = RotAng(i)
-                rec.Comment = "recalculated relative to " & refPlate
-                If PlateA(i) = refPlate Then
-                    rec.Lat = 90 : rec.Lon = 0 : rec.Ang = 0 : rec.Fixed = 0
-                End If
-                If Not byplate.ContainsKey(rec.Moving) Then byplate.Add(rec.Moving, New List(Of ROTREC))
-                byplate(rec.Moving).Add(rec)
+            If found Then
+                If refPlate <> 0 Then NewRef(refPlate, n)
+                ReDim Preserve recs(m + n)
+                For i = 1 To n
+                    m = m + 1
+                    With recs(m)
+                        .Moving = PlateA(i) : .Age = age : .Fixed = refPlate
+                        .Lat = RotLat(i) : .Lon = RotLong(i) : .Ang = RotAng(i)
+                        .Comment = plate_comment(PlateA(i), age)
+                        If PlateA(i) = refPlate Then .Lat = 90 : .Lon = 0 : .Ang = 0 : .Fixed = 0
+                    End With
+                Next
+            End If
+            more = False
+            For i = 1 To Parlen
+                If RotRecs(i).Age > age And (Not more Or RotRecs(i).Age < nxt) Then nxt = RotRecs(i).Age : more = True
             Next
+            age = nxt
+        Loop
+        If m = 0 Then Exit Sub
+        ' The new lines plate by plate, each plate's in age order.
+        keep_model(recs, m)
+        ReDim recs(m)
+        For i = 1 To m
+            recs(i) = RotRecs(PlateRec(i))
         Next
-        If byplate.Count = 0 Then Exit Sub
-        keep_model(byplate.Values.SelectMany(Function(l) l).ToList())
+        keep_model(recs, m)
     End Sub
 
-    ' Makes recs the loaded model.
-    Private Sub keep_model(ByVal recs As List(Of ROTREC))
+    ' The index k of plate in PlateId(1..Nplates), 0 when no line moves it.
+    Public Function plate_index(ByVal plate As Integer) As Integer
+        Dim k As Integer
+
+        plate_index = 0
+        For k = 1 To Nplates
+            If PlateId(k) = plate Then plate_index = k : Exit For
+        Next
+    End Function
+
+    ' The first comment of plate k's lines (the plate's name in most models).
+    Public Function plate_name(ByVal k As Integer) As String
         Dim i As Integer
 
-        ReDim RotRecs(recs.Count)
-        PlateRecs = New Dictionary(Of Integer, List(Of Integer))
-        For i = 1 To recs.Count
-            RotRecs(i) = recs(i - 1)
-            If Not PlateRecs.ContainsKey(RotRecs(i).Moving) Then PlateRecs.Add(RotRecs(i).Moving, New List(Of Integer))
-            PlateRecs(RotRecs(i).Moving).Add(i)
+        plate_name = ""
+        For i = PlateFirst(k) To PlateFirst(k + 1) - 1
+            If plate_name = "" Then plate_name = RotRecs(PlateRec(i)).Comment
         Next
-        Parlen = recs.Count
+    End Function
+
+    ' The comment of plate's first line at age, or its name when it has no line there.
+    Private Function plate_comment(ByVal plate As Integer, ByVal age As Double) As String
+        Dim k, p As Integer
+
+        p = plate_index(plate)
+        plate_comment = plate_name(p)
+        For k = PlateFirst(p + 1) - 1 To PlateFirst(p) Step -1
+            If RotRecs(PlateRec(k)).Age = age Then plate_comment = RotRecs(PlateRec(k)).Comment
+        Next
+    End Function
+
+    ' Makes recs(1..n) the loaded model, and lists its moving plates from the lowest id up.
+    Private Sub keep_model(ByVal recs() As ROTREC, ByVal n As Integer)
+        Dim i, k, m, plate As Integer
+        Dim more As Boolean
+
+        RotRecs = recs
+        Parlen = n
+        ReDim PlateId(n), PlateFirst(n + 1), PlateRec(n)
+        Nplates = 0
+        m = 0
+        more = True
+        Do While more
+            ' The next higher plate id.
+            more = False
+            For i = 1 To n
+                If (Nplates = 0 Or RotRecs(i).Moving > PlateId(Nplates)) And (Not more Or RotRecs(i).Moving < plate) Then plate = RotRecs(i).Moving : more = True
+            Next
+            If more Then
+                Nplates = Nplates + 1
+                PlateId(Nplates) = plate
+                PlateFirst(Nplates) = m + 1
+                For i = 1 To n
+                    If RotRecs(i).Moving = plate Then
+                        m = m + 1
+                        PlateRec(m) = i
+                    End If
+                Next
+            End If
+        Loop
+        PlateFirst(Nplates + 1) = m + 1
     End Sub
 
-    Private Function num(ByVal x As Double, ByVal pattern As String) As String
-        num = x.ToString(pattern, Globalization.CultureInfo.InvariantCulture)
+    ' x written by pattern with a '.' decimal point, as Open reads it back.
+    Public Function num(ByVal x As Double, ByVal pattern As String) As String
+        num = Replace(VB6.Format(x, pattern), ",", ".")
     End Function
 
 End Module

@@ -2,21 +2,13 @@ Option Strict Off
 Option Explicit On
 Friend Class PlatesId
 
-	' Lists the moving plates of the loaded rotation model, each with the first comment its lines
-	' give (the plate's name in most models).
+	' Lists the moving plates of the loaded rotation model, each with its name (plate_name).
 	Private Sub PlatesId_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-		Dim plates As List(Of Integer)
-		Dim plname As String
+		Dim k As Integer
 
 		List1.Items.Clear()
-		plates = MRotFile.PlateRecs.Keys.ToList()
-		plates.Sort()
-		For Each plate As Integer In plates
-			plname = ""
-			For Each k As Integer In MRotFile.PlateRecs(plate)
-				If MRotFile.RotRecs(k).Comment <> "" Then plname = MRotFile.RotRecs(k).Comment : Exit For
-			Next
-			List1.Items.Add(Format(plate, "000") & "  " & plname)
+		For k = 1 To MRotFile.Nplates
+			List1.Items.Add(Format(MRotFile.PlateId(k), "000") & "  " & MRotFile.plate_name(k))
 		Next
 		Text1.Text = Selected_Plate
 	End Sub

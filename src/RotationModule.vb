@@ -76,21 +76,15 @@ Module RotationModule
     ''' line, or whose plate circuit breaks) are left out.
     ''' </summary>
     Public Sub rotfnd(ByVal age As Double, ByRef n As Integer)
-        Dim plates As List(Of Integer)
+        Dim k As Integer
         Dim tlat, tlon, tang As Double
 
         n = 0
-        If MRotFile.Parlen = 0 Then
-            ReDim PlateA(0) : ReDim RotLat(0) : ReDim RotLong(0) : ReDim RotAng(0)
-            Exit Sub
-        End If
-        plates = MRotFile.PlateRecs.Keys.ToList()
-        plates.Sort()
-        ReDim PlateA(plates.Count) : ReDim RotLat(plates.Count) : ReDim RotLong(plates.Count) : ReDim RotAng(plates.Count)
-        For Each plate As Integer In plates
-            If total_rot(plate, age, 0, tlat, tlon, tang) Then
+        ReDim PlateA(MRotFile.Nplates) : ReDim RotLat(MRotFile.Nplates) : ReDim RotLong(MRotFile.Nplates) : ReDim RotAng(MRotFile.Nplates)
+        For k = 1 To MRotFile.Nplates
+            If total_rot(MRotFile.PlateId(k), age, 0, tlat, tlon, tang) Then
                 n = n + 1
-                PlateA(n) = plate : RotLat(n) = tlat : RotLong(n) = tlon : RotAng(n) = tang
+                PlateA(n) = MRotFile.PlateId(k) : RotLat(n) = tlat : RotLong(n) = tlon : RotAng(n) = tang
             End If
         Next
     End Sub
@@ -99,8 +93,7 @@ Module RotationModule
     ' of the stage between two lines of the same moving/fixed pair, then added to the fixed
     ' plate's own total rotation. False when the model does not reach the plate.
     Private Function total_rot(ByVal plate As Integer, ByVal age As Double, ByVal depth As Integer, ByRef rlat As Double, ByRef rlon As Double, ByRef rang As Double) As Boolean
-        Dim recs As List(Of Integer)
-        Dim k, fixd As Integer
+        Dim k, p, fixd As Integer
         Dim r1, r2 As MRotFile.ROTREC
         Dim slat, slon, sang, flat, flon, fang As Double
 
@@ -108,19 +101,20 @@ Module RotationModule
             rlat = 90 : rlon = 0 : rang = 0
             Return True
         End If
+        p = MRotFile.plate_index(plate)
         ' The depth limit stops a plate circuit that loops back on itself.
-        If depth > 100 OrElse Not MRotFile.PlateRecs.TryGetValue(plate, recs) Then Return False
+        If depth > 100 Or p = 0 Then Return False
         fixd = -1
-        For k = 0 To recs.Count - 1
-            r1 = MRotFile.RotRecs(recs(k))
+        For k = MRotFile.PlateFirst(p) To MRotFile.PlateFirst(p + 1) - 1
+            r1 = MRotFile.RotRecs(MRotFile.PlateRec(k))
             If r1.Age = age Then
                 rlat = r1.Lat : rlon = r1.Lon : rang = r1.Ang : fixd = r1.Fixed
                 Exit For
             End If
         Next
         If fixd = -1 Then
-            For k = 0 To recs.Count - 2
-                r1 = MRotFile.RotRecs(recs(k)) : r2 = MRotFile.RotRecs(recs(k + 1))
+            For k = MRotFile.PlateFirst(p) To MRotFile.PlateFirst(p + 1) - 2
+                r1 = MRotFile.RotRecs(MRotFile.PlateRec(k)) : r2 = MRotFile.RotRecs(MRotFile.PlateRec(k + 1))
                 If r1.Fixed = r2.Fixed And (age - r1.Age) * (age - r2.Age) < 0 Then
                     ' Stage from line 1 to line 2, a fraction of it added to line 1.
                     adder(r1.Lat, r1.Lon, -r1.Ang, r2.Lat, r2.Lon, r2.Ang, slat, slon, sang)

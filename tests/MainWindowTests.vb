@@ -526,6 +526,7 @@ Public Class MainWindowTests
         Dim r = MRotFile.RotRecs.Skip(1).Single(Function(x) x.Moving = 701 AndAlso x.Age = 20)
         Assert.Equal(201, r.Fixed)
         Assert.Equal(-12.0, r.Ang, 3)
+        Assert.Equal({"South America", "", "Africa", ""}, MRotFile.RotRecs.Skip(1).Select(Function(x) x.Comment))
         Assert.True(MRotFile.RotRecs.Skip(1).All(Function(x) x.Fixed = If(x.Moving = 201, 0, 201)))
     End Sub
 
