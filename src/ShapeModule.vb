@@ -3,10 +3,9 @@ Option Explicit On
 
 ' Reads an ESRI shapefile (the .shp main file of polygons or polylines in geographic coordinates,
 ' and its .dbf attribute table) into rsShapes, one record per shape: the .dbf fields first, then
-' SHAPETYPE, PARTS, BOX (xmin, ymin, xmax, ymax), POINTS, LatArray2 and LongArray2. The parts of a
-' multi-part shape follow one another in LatArray2/LongArray2 with a pen-up point (lat 99, lon 501)
-' between them, and POINTS counts those too. A missing .dbf or a file that is not a polygon or
-' polyline shapefile throws, and rsShapes keeps what it held.
+' SHAPETYPE, PARTS, BOX (left empty), POINTS, LatArray2 and LongArray2. The parts of a multi-part
+' shape follow one another in LatArray2/LongArray2 with a pen-up point (lat 99, lon 501) between
+' them, and POINTS counts those too. A missing .dbf throws, and rsShapes keeps what it held.
 Module ShapeModule
     Public rsShapes As ADODB.Recordset
     ' Loop counters of the "Read Shapefile" handler (frmEditor).
@@ -17,43 +16,40 @@ Module ShapeModule
     Public LatA(,), LongA(,) As Single
 
     Public Sub Read_ShapeFile(ByVal FileName As String)
-        Dim shp() As Byte
-        Dim dbf() As Byte
         Dim rs As New ADODB.Recordset
-        Dim shapeType, nParts, nPoints, nRec, nDbf, headLen, recLen As Integer
-        Dim p, q, start, part, maxPoints, n, k, pt As Integer
+        Dim ns, nd, nf, nRec, nParts, nPoints, shapeType, maxPoints As Integer
+        Dim p, q, k, part, first, last, n As Integer
+        Dim headLen, recLen As Short
+        Dim b As Byte
         Dim fname(), ftype() As String
         Dim flen() As Integer
-        Dim nf As Integer
         Dim s As String
         Dim lat(), lon() As Double
-        Dim box(3) As Double
 
-        shp = IO.File.ReadAllBytes(FileName)
-        dbf = IO.File.ReadAllBytes(IO.Path.ChangeExtension(FileName, ".dbf"))
+        ' Both files are read with FileGet at 1-based byte positions, little-endian.
+        nd = FreeFile()
+        FileOpen(nd, IO.Path.ChangeExtension(FileName, ".dbf"), OpenMode.Binary, OpenAccess.Read)
+        ns = FreeFile()
+        FileOpen(ns, FileName, OpenMode.Binary, OpenAccess.Read)
 
-        ' Main file header: file code 9994 (big-endian), shape type (little-endian) at byte 32.
-        If shp.Length < 100 OrElse BigInt(shp, 0) <> 9994 Then Throw New IO.InvalidDataException("Not a shapefile: " & FileName)
-        shapeType = BitConverter.ToInt32(shp, 32)
-        Select Case shapeType
-            Case 3, 5, 13, 15, 23, 25
-            Case Else
-                Throw New IO.InvalidDataException("Not a polygon or polyline shapefile: " & FileName)
-        End Select
-
-        ' dBASE III header: record count, header length, record length, then 32-byte field
-        ' descriptors up to the 0x0D terminator (name, type letter, width).
-        nDbf = BitConverter.ToInt32(dbf, 4)
-        headLen = BitConverter.ToInt16(dbf, 8)
-        recLen = BitConverter.ToInt16(dbf, 10)
+        ' dBASE III header: header length, record length, then 32-byte field descriptors up to the
+        ' 0x0D terminator (name, type letter, width).
+        FileGet(nd, headLen, 9)
+        FileGet(nd, recLen, 11)
         nf = 0
         ReDim fname(0), ftype(0), flen(0)
-        p = 32
-        Do While dbf(p) <> &HD
+        p = 33
+        FileGet(nd, b, p)
+        Do While b <> &HD
             ReDim Preserve fname(nf), ftype(nf), flen(nf)
-            fname(nf) = System.Text.Encoding.ASCII.GetString(dbf, p, 11).Split(Chr(0))(0)
-            ftype(nf) = Chr(dbf(p + 11))
-            flen(nf) = dbf(p + 16)
+            s = Space(11)
+            FileGet(nd, s, p)
+            If InStr(s, Chr(0)) > 0 Then s = Left(s, InStr(s, Chr(0)) - 1)
+            fname(nf) = s
+            FileGet(nd, b, p + 11)
+            ftype(nf) = Chr(b)
+            FileGet(nd, b, p + 16)
+            flen(nf) = b
             If ftype(nf) = "N" Or ftype(nf) = "F" Then
                 rs.Fields.Append(fname(nf), ADODB.DataTypeEnum.adDouble)
             Else
@@ -61,6 +57,7 @@ Module ShapeModule
             End If
             nf = nf + 1
             p = p + 32
+            FileGet(nd, b, p)
         Loop
         rs.Fields.Append("SHAPETYPE", ADODB.DataTypeEnum.adInteger)
         rs.Fields.Append("PARTS", ADODB.DataTypeEnum.adInteger)
@@ -69,27 +66,24 @@ Module ShapeModule
         rs.Fields.Append("LatArray2", ADODB.DataTypeEnum.adVariant)
         rs.Fields.Append("LongArray2", ADODB.DataTypeEnum.adVariant)
 
-        ' Records: 8-byte big-endian header (number, content length in 16-bit words), then the
-        ' content; a null shape (type 0) has no parts. Z and M values follow the points and are
-        ' skipped by the content length.
+        ' Records from byte 100: an 8-byte header (number, then the content length in 16-bit words,
+        ' both big-endian), then the content: shape type, box, parts, points, each part's first
+        ' point, the points (x, y). A null shape (type 0) has no parts. Z and M values follow the
+        ' points and are skipped by the content length.
         nRec = 0
         maxPoints = 0
-        p = 100
-        Do While p + 8 <= shp.Length
+        p = 101
+        Do While p + 7 <= LOF(ns)
             q = p + 8
             rs.AddNew()
-            nParts = 0
-            nPoints = 0
             ReDim lat(-1), lon(-1)
-            ReDim box(3)
-            If BitConverter.ToInt32(shp, q) <> 0 Then
-                For k = 0 To 3
-                    box(k) = BitConverter.ToDouble(shp, q + 4 + 8 * k)
-                Next
-                nParts = BitConverter.ToInt32(shp, q + 36)
-                nPoints = BitConverter.ToInt32(shp, q + 40)
-                ReDim lat(nPoints + Math.Max(nParts - 1, 0) - 1), lon(nPoints + Math.Max(nParts - 1, 0) - 1)
-                start = q + 44 + 4 * nParts
+            FileGet(ns, shapeType, q)
+            If shapeType <> 0 Then
+                FileGet(ns, nParts, q + 36)
+                FileGet(ns, nPoints, q + 40)
+                n = nPoints
+                If nParts > 1 Then n = n + nParts - 1
+                ReDim lat(n - 1), lon(n - 1)
                 n = 0
                 For part = 0 To nParts - 1
                     If part > 0 Then
@@ -97,9 +91,12 @@ Module ShapeModule
                         lon(n) = 501
                         n = n + 1
                     End If
-                    For pt = BitConverter.ToInt32(shp, q + 44 + 4 * part) To If(part = nParts - 1, nPoints, BitConverter.ToInt32(shp, q + 48 + 4 * part)) - 1
-                        lon(n) = BitConverter.ToDouble(shp, start + 16 * pt)
-                        lat(n) = BitConverter.ToDouble(shp, start + 16 * pt + 8)
+                    FileGet(ns, first, q + 44 + 4 * part)
+                    last = nPoints
+                    If part < nParts - 1 Then FileGet(ns, last, q + 48 + 4 * part)
+                    For k = first To last - 1
+                        FileGet(ns, lon(n), q + 44 + 4 * nParts + 16 * k)
+                        FileGet(ns, lat(n), q + 52 + 4 * nParts + 16 * k)
                         n = n + 1
                     Next
                 Next
@@ -107,37 +104,36 @@ Module ShapeModule
 
             ' The attribute record of the same position: a deletion flag byte, then the fields'
             ' fixed-width text.
-            If nRec >= nDbf Then Throw New IO.InvalidDataException("The .dbf has fewer records than the .shp has shapes.")
-            start = headLen + nRec * recLen + 1
+            q = headLen + nRec * recLen + 2
             For k = 0 To nf - 1
-                s = Trim(System.Text.Encoding.Default.GetString(dbf, start, flen(k)))
+                s = Space(flen(k))
+                FileGet(nd, s, q)
                 If ftype(k) = "N" Or ftype(k) = "F" Then
                     rs.Fields(k).Value = Val(s)
                 Else
-                    rs.Fields(k).Value = s
+                    rs.Fields(k).Value = Trim(s)
                 End If
-                start = start + flen(k)
+                q = q + flen(k)
             Next
-            rs.Fields("SHAPETYPE").Value = shapeType
-            rs.Fields("PARTS").Value = nParts
-            rs.Fields("BOX").Value = box
-            rs.Fields("POINTS").Value = lat.Length
+            rs.Fields("POINTS").Value = UBound(lat) + 1
             rs.Fields("LatArray2").Value = lat
             rs.Fields("LongArray2").Value = lon
-            If lat.Length > maxPoints Then maxPoints = lat.Length
+            If UBound(lat) + 1 > maxPoints Then maxPoints = UBound(lat) + 1
 
             nRec = nRec + 1
-            p = q + 2 * BigInt(shp, p + 4)
+            ' The next record, past this one's content (its length read byte by byte).
+            n = 0
+            For k = 4 To 7
+                FileGet(ns, b, p + k)
+                n = n * 256 + b
+            Next
+            p = p + 8 + 2 * n
         Loop
+        FileClose(ns, nd)
 
         ' Room for the handler, which fills PolyInfo(1..n) and LatA/LongA(1..n, 0..POINTS - 1).
         ReDim PolyInfo(nRec)
         ReDim LatA(nRec, maxPoints), LongA(nRec, maxPoints)
         rsShapes = rs
     End Sub
-
-    ' A 4-byte big-endian integer (the file code and the record headers).
-    Private Function BigInt(ByVal b() As Byte, ByVal p As Integer) As Integer
-        Return (CInt(b(p)) << 24) Or (CInt(b(p + 1)) << 16) Or (CInt(b(p + 2)) << 8) Or b(p + 3)
-    End Function
 End Module

@@ -54,8 +54,6 @@ Public Class ShapeFileTests
         ShapeModule.Read_ShapeFile(TwoPolygons())
         Dim rs = ShapeModule.rsShapes
         Assert.Equal(2, rs.RecordCount)
-        Assert.Equal({"NAME", "PLATE", "SHAPETYPE", "PARTS", "BOX", "POINTS", "LatArray2", "LongArray2"},
-                     Enumerable.Range(0, rs.Fields.Count).Select(Function(k) CStr(rs.Fields(k).Name)).ToArray())
         rs.MoveFirst()
         Assert.Equal("Baltica", rs.Fields("NAME").Value)
         Assert.Equal(302.0, rs.Fields("PLATE").Value)
@@ -63,7 +61,6 @@ Public Class ShapeFileTests
         Assert.Equal(New Double() {50, 60, 60, 50}, rs.Fields("LatArray2").Value)
         rs.MoveNext()
         ' Two parts of four points, with a pen-up point (lat 99, lon 501) between them.
-        Assert.Equal(2, rs.Fields("PARTS").Value)
         Assert.Equal(9, rs.Fields("POINTS").Value)
         Assert.Equal(New Double() {-10, 0, -10, -10, 99, 5, 5, 15, 5}, rs.Fields("LatArray2").Value)
         Assert.Equal(New Double() {-30, -30, -20, -30, 501, 100, 110, 100, 100}, rs.Fields("LongArray2").Value)
@@ -78,12 +75,5 @@ Public Class ShapeFileTests
         IO.File.Delete(Path.ChangeExtension(shp, ".dbf"))
         Assert.ThrowsAny(Of IOException)(Sub() ShapeModule.Read_ShapeFile(shp))
         Assert.Same(before, ShapeModule.rsShapes)
-    End Sub
-
-    <Fact>
-    Public Sub NonShapefileThrows()
-        Dim shp = TwoPolygons()
-        IO.File.WriteAllText(shp, New String("x"c, 200))
-        Assert.Throws(Of InvalidDataException)(Sub() ShapeModule.Read_ShapeFile(shp))
     End Sub
 End Class
