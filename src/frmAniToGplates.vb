@@ -5,7 +5,6 @@ Friend Class frmAniToGplates
 	
 	Private Sub Command1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command1.Click
 		
-		Tcancel = -1
 		Me.Close()
 		
 	End Sub
@@ -20,46 +19,27 @@ Friend Class frmAniToGplates
 		Dim nf, i As Integer
 		Dim tline As String
 		
-		If Not IsNumeric(Text1.Text) Or Not IsNumeric(Text2.Text) Then
-			MsgBox("Enter the moving and the fixed plate id", MsgBoxStyle.Information, "Information")
-			Exit Sub
-		End If
 		nf = FreeFile()
 		Try
 			FileOpen(nf, Text3.Text, OpenMode.Output)
-			Try
-				For i = 1 To lenani
-					tline = num(Val(Text1.Text), "000") & "  " & num(Val(anicom(i)), "0.0###") & "  " & num(Val(ANILAT(i)), "0.00##") & "  " & num(Val(ANILONG(i)), "0.00##") & "  " & num(Val(ANIANG(i)), "0.00##") & "  " & num(Val(Text2.Text), "000")
-					If Trim(anicon(i)) <> "" Then tline = tline & "  !" & Trim(anicon(i))
-					PrintLine(nf, tline)
-				Next i
-			Finally
-				FileClose(nf)
-			End Try
-		Catch ex As Exception
-			MsgBox(ex.Message, MsgBoxStyle.Critical, "Warning")
+			For i = 1 To lenani
+				tline = num(Val(Text1.Text), "000") & "  " & num(Val(anicom(i)), "0.0###") & "  " & num(Val(ANILAT(i)), "0.00##") & "  " & num(Val(ANILONG(i)), "0.00##") & "  " & num(Val(ANIANG(i)), "0.00##") & "  " & num(Val(Text2.Text), "000")
+				If Trim(anicon(i)) <> "" Then tline = tline & "  !" & Trim(anicon(i))
+				PrintLine(nf, tline)
+			Next i
+			FileClose(nf)
+		Catch
+			FileClose(nf)
+			MsgBox("Error occurred trying to write the file, please retry.", MsgBoxStyle.Critical, "Warning")
 			Exit Sub
 		End Try
-		Tcancel = 0
 		Me.Close()
 		
 	End Sub
 	
 	Private Sub frmAniToGplates_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-		Dim i As Integer
 		
-		' Closing from the title bar counts as Cancel.
-		Tcancel = -1
-		Label4.Text = lenani & " rows: age, latitude, longitude, angle, continent"
-		List1.Items.Clear()
-		For i = 1 To lenani
-			List1.Items.Add(anicom(i) & "  " & ANILAT(i) & "  " & ANILONG(i) & "  " & ANIANG(i) & "  " & anicon(i))
-		Next i
 		Text3.Text = gm_pat & "\output\gplates.rot"
 		
 	End Sub
-	
-	Private Function num(ByVal x As Double, ByVal pattern As String) As String
-		num = x.ToString(pattern, Globalization.CultureInfo.InvariantCulture)
-	End Function
 End Class

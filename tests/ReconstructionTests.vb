@@ -77,7 +77,6 @@ Public Class ReconstructionTests
                 Assert.Equal(OPENSAVE.anicon(i), .Comment)
             End With
         Next
-        Assert.Equal(0, OPENSAVE.Tcancel)
     End Sub
 
     <Fact>
