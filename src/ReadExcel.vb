@@ -1,6 +1,5 @@
 Option Strict Off
 Option Explicit On
-Imports ExcelDataReader
 Friend Class ReadExcel
 	Inherits System.Windows.Forms.Form
 
@@ -8,11 +7,6 @@ Friend Class ReadExcel
 	' such as the tab-separated list.xls that Export > Excel writes) into gp/vgp/lenvgp, one row
 	' per VGP in the export's column order: name, then vgp(1..10). A row with text in any of the
 	' ten value columns (a header) or with all ten empty is skipped. The rows replace the table.
-	Private Sub ReadExcel_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-		' Closing from the title bar counts as Cancel.
-		Tcancel = -1
-	End Sub
-
 	Private Sub Command3_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command3.Click
 		Dim dlg As New OpenFileDialog
 		dlg.Filter = "Spreadsheets (*.xls;*.xlsx;*.csv;*.txt)|*.xls;*.xlsx;*.csv;*.txt|All files (*.*)|*.*"
@@ -21,34 +15,63 @@ Friend Class ReadExcel
 	End Sub
 
 	Private Sub Command1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command1.Click
-		Dim rows As List(Of Object())
+		Dim stream As IO.Stream
+		Dim reader As ExcelDataReader.IExcelDataReader
+		Dim rname(UBound(gp)) As String
+		Dim rval(10, UBound(gp)) As Double
+		Dim k, j As Integer
+		Dim ok, filled As Boolean
+		Dim cell As Object
+		Dim s As String
+
+		k = 1
 		Try
-			rows = read_sheet(Text1.Text)
-		Catch ex As Exception
-			MsgBox("Could not read " & Text1.Text & ": " & ex.Message, MsgBoxStyle.Exclamation, "Import Excel File")
+			stream = New IO.MemoryStream(IO.File.ReadAllBytes(Text1.Text))
+			Try
+				reader = ExcelDataReader.ExcelReaderFactory.CreateReader(stream)
+			Catch ex As ExcelDataReader.Exceptions.HeaderException
+				' Not an Excel workbook: read as delimited text (comma, semicolon, tab ... detected
+				' from its first lines).
+				stream.Position = 0
+				reader = ExcelDataReader.ExcelReaderFactory.CreateCsvReader(stream)
+			End Try
+			' The cells of the first sheet, row by row, into row k. A number cell, or a text cell
+			' holding a number, gives its value; an empty cell gives 0; other text skips the row.
+			Do While reader.Read() And k <= UBound(gp)
+				ok = True
+				filled = False
+				For j = 0 To 10
+					cell = Nothing
+					If j < reader.FieldCount Then cell = reader.GetValue(j)
+					s = Trim(CStr(cell))
+					rval(j, k) = 0
+					If j = 0 Then
+						rname(k) = s
+					ElseIf s <> "" Then
+						filled = True
+						If Not TypeOf cell Is String Then
+							rval(j, k) = CDbl(cell)
+						ElseIf IsNumeric(s) Then
+							rval(j, k) = Val(s)
+						Else
+							ok = False
+						End If
+					End If
+				Next j
+				If ok And filled Then k = k + 1
+			Loop
+			reader.Close()
+		Catch
+			MsgBox("Could not read " & Text1.Text, MsgBoxStyle.Exclamation, "Import Excel File")
 			Exit Sub
 		End Try
-		Dim k, j As Integer
-		Dim vals(10) As Double
-		Dim ok, filled As Boolean
-		k = 1
-		For Each row As Object() In rows
-			If k > UBound(gp) Then Exit For
-			ok = True
-			filled = False
-			For j = 1 To 10
-				If Not cell_value(row, j, vals(j)) Then ok = False
-				If Not cell_empty(row, j) Then filled = True
-			Next j
-			If ok And filled Then
-				gp(k) = If(cell_empty(row, 0), "", Trim(CStr(row(0))))
-				For j = 1 To 10
-					vgp(j, k) = vals(j)
-				Next j
-				k = k + 1
-			End If
-		Next
 		lenvgp = k - 1
+		For k = 1 To lenvgp
+			gp(k) = rname(k)
+			For j = 1 To 10
+				vgp(j, k) = rval(j, k)
+			Next j
+		Next k
 		Tcancel = 0
 		Me.Close()
 	End Sub
@@ -57,45 +80,4 @@ Friend Class ReadExcel
 		Tcancel = -1
 		Me.Close()
 	End Sub
-
-	' The cells of the first sheet, row by row. A file that is not an Excel workbook is read as
-	' delimited text (comma, semicolon, tab ... detected from its first lines).
-	Private Function read_sheet(ByVal fileName As String) As List(Of Object())
-		Dim rows As New List(Of Object())
-		Dim reader As IExcelDataReader
-		Using stream As IO.Stream = IO.File.OpenRead(fileName)
-			Try
-				reader = ExcelReaderFactory.CreateReader(stream)
-			Catch ex As ExcelDataReader.Exceptions.HeaderException
-				stream.Position = 0
-				reader = ExcelReaderFactory.CreateCsvReader(stream)
-			End Try
-			Using reader
-				While reader.Read()
-					Dim row(reader.FieldCount - 1) As Object
-					For j As Integer = 0 To reader.FieldCount - 1
-						row(j) = reader.GetValue(j)
-					Next j
-					rows.Add(row)
-				End While
-			End Using
-		End Using
-		Return rows
-	End Function
-
-	Private Function cell_empty(ByVal row As Object(), ByVal j As Integer) As Boolean
-		Return j > UBound(row) OrElse row(j) Is Nothing OrElse IsDBNull(row(j)) OrElse Trim(CStr(row(j))) = ""
-	End Function
-
-	' A number cell, or a text cell holding a number written with a decimal point; an empty cell
-	' gives 0. False for other text.
-	Private Function cell_value(ByVal row As Object(), ByVal j As Integer, ByRef value As Double) As Boolean
-		value = 0
-		If cell_empty(row, j) Then Return True
-		If TypeOf row(j) Is String Then
-			Return Double.TryParse(Trim(row(j)), Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, value)
-		End If
-		value = Convert.ToDouble(row(j), Globalization.CultureInfo.InvariantCulture)
-		Return True
-	End Function
 End Class

@@ -5,17 +5,11 @@ Friend Class frmEdVgp
 
 	' Edits row Gridx of the VGP table: Text1 holds the name (gp), Text2..Text11 the ten values
 	' vgp(1..10) (Dec, Inc, a95, site lat, site lon, pole lat, pole lon, dp, dm, age).
-	Private Function Box(ByVal n As Integer) As TextBox
-		Return CType(Me.Controls("Text" & n), TextBox)
-	End Function
-
 	Private Sub frmEdVgp_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 		Dim j As Integer
-		' Closing from the title bar counts as Cancel.
-		Tcancel = -1
 		Text1.Text = gp(Gridx)
 		For j = 1 To 10
-			Box(j + 1).Text = VB6.Format(vgp(j, Gridx), "0.00")
+			Me.Controls("Text" & (j + 1)).Text = VB6.Format(vgp(j, Gridx), "0.00")
 		Next j
 	End Sub
 
@@ -24,7 +18,7 @@ Friend Class frmEdVgp
 		gp(Gridx) = Trim(Text1.Text)
 		For j = 1 To 10
 			' Val gives 0 for an empty or non-numeric box.
-			vgp(j, Gridx) = Val(Box(j + 1).Text)
+			vgp(j, Gridx) = Val(Me.Controls("Text" & (j + 1)).Text)
 		Next j
 		Tcancel = 0
 		Me.Close()
