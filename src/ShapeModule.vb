@@ -59,6 +59,8 @@ Module ShapeModule
             p = p + 32
             FileGet(nd, b, p)
         Loop
+        ' Six fields of its own (the import lists every field but the last six); the first three
+        ' stay empty.
         rs.Fields.Append("SHAPETYPE", ADODB.DataTypeEnum.adInteger)
         rs.Fields.Append("PARTS", ADODB.DataTypeEnum.adInteger)
         rs.Fields.Append("BOX", ADODB.DataTypeEnum.adVariant)
