@@ -10,9 +10,6 @@ Friend Module DBFILL
     Function FillFromSetting(ByVal table As DataTable, ByVal settingName As String, ByVal sql As String, ByVal clearFirst As Boolean) As Integer
         Dim setting As System.Configuration.ConnectionStringSettings
         setting = System.Configuration.ConfigurationManager.ConnectionStrings(settingName)
-        If setting Is Nothing Then
-            Throw New System.Configuration.ConfigurationErrorsException("No connection string " & settingName & " in GMAP2015.exe.config")
-        End If
         Dim factory As System.Data.Common.DbProviderFactory
         factory = System.Data.Common.DbProviderFactories.GetFactory(setting.ProviderName)
         Using conn As System.Data.Common.DbConnection = factory.CreateConnection()

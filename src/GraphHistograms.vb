@@ -4,7 +4,6 @@ Friend Class GraphHistograms
     Inherits System.Windows.Forms.Form
 
     Private Sub GraphHistograms_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        Chart1.Application = "YOUR_DOTNETCHARTING_LICENSE_KEY"
         Call draw_histogram()
     End Sub
 

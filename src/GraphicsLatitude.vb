@@ -13,7 +13,6 @@ Friend Class GraphicsLatitude
         Dim S As New dotnetCHARTING.WinForms.Series
         Dim E As dotnetCHARTING.WinForms.Element
 
-        Chart1.Application = "YOUR_DOTNETCHARTING_LICENSE_KEY"
         Chart1.Title = filevgp
         Chart1.DefaultSeries.Type = dotnetCHARTING.WinForms.SeriesType.Marker
         Chart1.XAxis.Label.Text = "Age (Ma)"

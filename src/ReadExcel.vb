@@ -9,8 +9,6 @@ Friend Class ReadExcel
 	' per VGP in the export's column order: name, then vgp(1..10). A row with text in any of the
 	' ten value columns (a header) or with all ten empty is skipped. The rows replace the table.
 	Private Sub ReadExcel_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-		' Closing from the title bar counts as Cancel.
-		Tcancel = -1
 	End Sub
 
 	Private Sub Command3_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command3.Click

@@ -6,8 +6,6 @@ Friend Class frmApwp
 	' APW Paths > Build Spline Path: the settings of the spline job (apw, pja, pascal). CheckBox1
 	' (resample at intervalue) is read by SPLINE.pascal after the form has closed.
 	Private Sub frmApwp_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-		' Closing from the title bar counts as Cancel.
-		Tcancel = -1
 		Text1.Text = smooth
 		Option1.Checked = (splineselect = "q")
 		Option2.Checked = (splineselect = "a")

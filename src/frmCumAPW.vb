@@ -14,7 +14,6 @@ Friend Class frmCumAPW
         Dim E As dotnetCHARTING.WinForms.Element
         Dim CA2 As dotnetCHARTING.WinForms.ChartArea
 
-        Chart1.Application = "YOUR_DOTNETCHARTING_LICENSE_KEY"
         Chart1.Title = filevgp
         Chart1.DefaultSeries.Type = dotnetCHARTING.WinForms.SeriesType.Line
         Chart1.XAxis.Label.Text = "Age (Ma)"

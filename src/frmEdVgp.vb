@@ -11,8 +11,6 @@ Friend Class frmEdVgp
 
 	Private Sub frmEdVgp_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 		Dim j As Integer
-		' Closing from the title bar counts as Cancel.
-		Tcancel = -1
 		Text1.Text = gp(Gridx)
 		For j = 1 To 10
 			Box(j + 1).Text = VB6.Format(vgp(j, Gridx), "0.00")

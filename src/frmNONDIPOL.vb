@@ -6,11 +6,6 @@ Friend Class frmNONDIPOL
 	' Calculate > Non-dipole field corrections: G2 and G3 are the axial quadrupole and octupole
 	' terms as fractions of the axial dipole. OK corrects the inclination vgp(2, i) of every row
 	' as frmGlobalAPW's g2g3 does for its files; the caller then recalculates the poles.
-	Private Sub frmNONDIPOL_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-		' Closing from the title bar counts as Cancel.
-		Tcancel = -1
-	End Sub
-
 	Private Sub Command1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command1.Click
 		Dim g2, g3, x, y, temp4, temp5, incl As Double
 		Dim i As Integer

@@ -25,8 +25,6 @@ Friend Class frmNS
 	
 	Private Sub frmNS_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 		
-		' Closing from the title bar counts as Cancel.
-		Tcancel = -1
 		' The callers put the first VGP of the table in alat/along.
 		Label1.Text = "First VGP: " & VB6.Format(alat, "0.00") & "  " & VB6.Format(along, "0.00")
 		Option2.Checked = (south = "s")

@@ -5,8 +5,6 @@ Friend Class frmPallat
 
 	' The reference locality for Calculate > Paleolatitude Reference: rlat, rlon.
 	Private Sub frmPallat_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-		' Closing from the title bar counts as Cancel.
-		Tcancel = -1
 		Text1.Text = VB6.Format(rlat, "0.00")
 		Text2.Text = VB6.Format(rlon, "0.00")
 	End Sub

@@ -5,8 +5,6 @@ Friend Class frmPolref
 
 	' The reference pole for Calculate > Pole Reference: prlat, prlong and its A95 (A95REF).
 	Private Sub frmPolref_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-		' Closing from the title bar counts as Cancel.
-		Tcancel = -1
 		Text1.Text = VB6.Format(prlat, "0.00")
 		Text2.Text = VB6.Format(prlong, "0.00")
 		Text3.Text = VB6.Format(A95REF, "0.00")

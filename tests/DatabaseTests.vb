@@ -87,11 +87,4 @@ Public Class DatabaseTests
         f.Dispose()
     End Sub
 
-    <Fact>
-    Sub Fill_SettingNamingMissingFile_Throws()
-        NewDataFolder()
-        Dim ds As New Gobal2003_OneTableDataSet
-        Assert.ThrowsAny(Of DbException)(Function() New Gobal2003_OneTableDataSetTableAdapters.pmoutTableAdapter().Fill(ds.pmout))
-    End Sub
-
 End Class

@@ -8,9 +8,9 @@ Public Module Dialogs
     Private WithEvents ticker As Timer
     Private tickerThread As Integer
 
-    ''' <summary>Acts on the next form of type T that opens.</summary>
+    ''' <summary>Acts on the next form of type T (not a subclass of T) that opens.</summary>
     Public Sub Answer(Of T As Form)(ByVal handler As Action(Of T))
-        Queue(Function(f) TypeOf f Is T, Sub(f) handler(DirectCast(f, T)))
+        Queue(Function(f) f.GetType() Is GetType(T), Sub(f) handler(DirectCast(f, T)))
     End Sub
 
     ''' <summary>Clicks the button captioned caption ("OK", "Yes", "No", "Cancel") on the next message box.</summary>
