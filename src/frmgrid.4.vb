@@ -217,6 +217,13 @@ Partial Friend Class frmgrid
         Text = RowSelected.ToString & "   " & RowNumbers.ToString
     End Sub
 
+    ' Mono's grid selects the rows of a row header click but raises no RowHeaderMouseClick, so the
+    ' click runs it here (Windows' grid raises it itself).
+    Private Sub DataGridView1_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DataGridView1.MouseClick
+        Dim hit As DataGridView.HitTestInfo = DataGridView1.HitTest(e.X, e.Y)
+        If Type.GetType("Mono.Runtime") IsNot Nothing And hit.Type = DataGridViewHitTestType.RowHeader Then DataGridView1_RowHeaderMouseClick(sender, New DataGridViewCellMouseEventArgs(hit.ColumnIndex, hit.RowIndex, e.X - hit.ColumnX, e.Y - hit.RowY, e))
+    End Sub
+
 
     Private Sub mnuInvert_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInvert.Click
         

@@ -50,28 +50,35 @@ Public Class AnimationTableTests
     End Function
 
     ' Opens Animation > Table as the main window does, runs job on the open table, then closes it.
+    ' A failure in job is thrown again here (the table's message loop drops it).
     Private Sub InTable(ByVal job As Action(Of frmAni))
+        Dim failure As Exception = Nothing
         Dialogs.Answer(Of frmAni)(Sub(f)
                                       Try
                                           job(f)
+                                      Catch ex As Exception
+                                          failure = ex
                                       Finally
                                           f.Close()
                                       End Try
                                   End Sub)
         ed.TableToolStripMenuItem1.PerformClick()
+        If failure IsNot Nothing Then Throw failure
         Assert.Equal(0, Dialogs.Unanswered)
     End Sub
 
-    ' A click (or double click) on grid row index's header. Mono's grid selects the row on a
-    ' header click but never raises RowHeaderMouseClick, so the event is raised here as the
-    ' Windows grid raises it.
+    ' A click (or double click) on grid row index's header: the row selected, then the grid's
+    ' mouse click (or double click) at the middle of its header.
     Private Shared Sub ClickRowHeader(ByVal f As frmAni, ByVal index As Integer, Optional ByVal twice As Boolean = False)
         Dim g = f.DataGridView1
         g.ClearSelection()
         g.Rows(index).Selected = True
-        Dim e As New DataGridViewCellMouseEventArgs(-1, index, 5, 5, New MouseEventArgs(MouseButtons.Left, If(twice, 2, 1), 5, 5, 0))
-        GetType(DataGridView).GetMethod(If(twice, "OnRowHeaderMouseDoubleClick", "OnRowHeaderMouseClick"),
+        Dim box = g.GetRowDisplayRectangle(index, False)
+        Dim e As New MouseEventArgs(MouseButtons.Left, If(twice, 2, 1), g.RowHeadersWidth \ 2, box.Y + box.Height \ 2, 0)
+        GetType(DataGridView).GetMethod(If(twice, "OnMouseDoubleClick", "OnMouseClick"),
             Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {e})
+        ' A click that picks nothing fails here, not at the unanswered "Select ... first" box.
+        Assert.Equal(index + 1, OPENSAVE.Gridx)
     End Sub
 
     Private Shared Sub Near(ByVal expected As Double, ByVal actual As String, Optional ByVal tol As Double = 0.051)
