@@ -767,7 +767,11 @@ Friend Class frmAni
 
     Private Sub DataGridView1_RowHeaderMouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles DataGridView1.RowHeaderMouseClick
 
-        RowSelected = DataGridView1.SelectedRows.Item(0).Index
+        ' The block's last row: Mono lists the rows of a shift-click upward in another order.
+        RowSelected = 0
+        For Each row As DataGridViewRow In DataGridView1.SelectedRows
+            If row.Index > RowSelected Then RowSelected = row.Index
+        Next
         RowSelected = RowSelected + 1
         RowNumbers = DataGridView1.SelectedRows.Count
         OPENSAVE.Erow = RowSelected
@@ -804,7 +808,11 @@ Friend Class frmAni
             OPENSAVE.filename = ""
         End If
 
-        RowSelected = DataGridView1.SelectedRows.Item(0).Index
+        ' The block's last row: Mono lists the rows of a shift-click upward in another order.
+        RowSelected = 0
+        For Each row As DataGridViewRow In DataGridView1.SelectedRows
+            If row.Index > RowSelected Then RowSelected = row.Index
+        Next
         RowSelected = RowSelected + 1
         RowNumbers = DataGridView1.SelectedRows.Count
         OPENSAVE.Erow = RowSelected

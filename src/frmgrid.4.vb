@@ -204,7 +204,11 @@ Partial Friend Class frmgrid
     Private Sub DataGridView1_RowHeaderMouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles DataGridView1.RowHeaderMouseClick
         ' The value is made 1-based to match the vgp index. Gridx takes the selection as one block
         ' ending at that row, so row 10 with 3 rows selected gives Gridx 8.
-        RowSelected = DataGridView1.SelectedRows.Item(0).Index
+        ' The block's last row: Mono lists the rows of a shift-click upward in another order.
+        RowSelected = 0
+        For Each row As DataGridViewRow In DataGridView1.SelectedRows
+            If row.Index > RowSelected Then RowSelected = row.Index
+        Next
         RowSelected = RowSelected + 1
         RowNumbers = DataGridView1.SelectedRows.Count
         Erow = RowSelected
