@@ -63,6 +63,4 @@ Public Class DatabaseTests
         Assert.Equal(1, f.BindingSource1.Count)
         f.Dispose()
     End Sub
-
-
 End Class
