@@ -8,4 +8,23 @@ Module [Global]
     ' The reference plate id (the main window's "GPlates Ref_Id" box); 0 = the absolute frame.
     Public Selected_Plate As Integer
 
+    ' Mono's grid loses a block of picked rows part way through its own delete when the current
+    ' cell sits in the block, and then fails; so under Mono DELETE on a block (the VGP table, the
+    ' animation table) removes the rows from the bound view here, highest first, and the grid's own
+    ' delete then finds none picked (Windows' grid deletes the block itself).
+    Public Sub DeletePickedRows(ByVal grid As DataGridView, ByVal e As KeyEventArgs)
+        Dim picked() As Integer
+        Dim i As Integer
+        If Type.GetType("Mono.Runtime") Is Nothing Or e.KeyCode <> Keys.Delete Or grid.SelectedRows.Count < 2 Then Exit Sub
+        ReDim picked(grid.SelectedRows.Count - 1)
+        For i = 0 To UBound(picked)
+            picked(i) = grid.SelectedRows(i).Index
+        Next i
+        Array.Sort(picked)
+        grid.ClearSelection()
+        For i = UBound(picked) To 0 Step -1
+            If Not grid.Rows(picked(i)).IsNewRow Then CType(grid.DataSource, DataView).Delete(picked(i))
+        Next i
+    End Sub
+
 End Module

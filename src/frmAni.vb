@@ -796,6 +796,9 @@ Friend Class frmAni
         Dim hit As DataGridView.HitTestInfo = DataGridView1.HitTest(e.X, e.Y)
         If Type.GetType("Mono.Runtime") IsNot Nothing And hit.Type = DataGridViewHitTestType.RowHeader Then DataGridView1_RowHeaderMouseDoubleClick(sender, New DataGridViewCellMouseEventArgs(hit.ColumnIndex, hit.RowIndex, e.X - hit.ColumnX, e.Y - hit.RowY, e))
     End Sub
+    Private Sub DataGridView1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DataGridView1.KeyDown
+        DeletePickedRows(DataGridView1, e)
+    End Sub
     Private Sub DataGridView1_RowHeaderMouseDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles DataGridView1.RowHeaderMouseDoubleClick
         CMDialog1Open.Filter = "Continent Files (*.c97)|*.c97"
         CMDialog1Open.FilterIndex = 1

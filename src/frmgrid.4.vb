@@ -228,6 +228,10 @@ Partial Friend Class frmgrid
         If Type.GetType("Mono.Runtime") IsNot Nothing And hit.Type = DataGridViewHitTestType.RowHeader Then DataGridView1_RowHeaderMouseClick(sender, New DataGridViewCellMouseEventArgs(hit.ColumnIndex, hit.RowIndex, e.X - hit.ColumnX, e.Y - hit.RowY, e))
     End Sub
 
+    Private Sub DataGridView1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DataGridView1.KeyDown
+        DeletePickedRows(DataGridView1, e)
+    End Sub
+
 
     Private Sub mnuInvert_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInvert.Click
         

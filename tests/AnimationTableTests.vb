@@ -272,17 +272,22 @@ Public Class AnimationTableTests
 
     <Fact>
     Public Sub EditingTheGrid_WritesBackToTheTable()
+        SetRow(4, Cont("4d"), "0", "0", "0", "40")
+        OPENSAVE.lenani = 4
         InTable(Sub(f)
                     Dim g = f.DataGridView1
                     g.Rows(0).Cells("EulerAngle").Value = 5.5F
                     g.Sort(g.Columns("AGE/Comment"), System.ComponentModel.ListSortDirection.Descending)
-                    ' DELETE on the selected first row (age 30), as the grid takes the key.
-                    g.ClearSelection() : g.Rows(0).Selected = True
-                    GetType(DataGridView).GetMethod("ProcessDeleteKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {Keys.Delete})
+                    ' Row 3's age cell clicked, rows 2-3 (ages 30, 20) picked by their headers, then
+                    ' DELETE as the key reaches the grid.
+                    g.CurrentCell = g.Rows(2).Cells("AGE/Comment")
+                    ClickRowHeader(f, 1)
+                    g.Rows(2).Selected = True
+                    GetType(DataGridView).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New KeyEventArgs(Keys.Delete)})
                 End Sub)
-        ' Sorted by age downwards (30, 20, 10), then the first row deleted.
+        ' Sorted by age downwards (40, 30, 20, 10), then the second and third rows deleted.
         Assert.Equal(2, OPENSAVE.lenani)
-        Assert.Equal({Cont("2b"), Cont("1a")}, {OPENSAVE.anicon(1), OPENSAVE.anicon(2)})
+        Assert.Equal({Cont("4d"), Cont("1a")}, {OPENSAVE.anicon(1), OPENSAVE.anicon(2)})
         Assert.Equal("5.5", OPENSAVE.ANIANG(2))
     End Sub
 
