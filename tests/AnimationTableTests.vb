@@ -278,8 +278,8 @@ Public Class AnimationTableTests
                     Dim g = f.DataGridView1
                     g.Rows(0).Cells("EulerAngle").Value = 5.5F
                     g.Sort(g.Columns("AGE/Comment"), System.ComponentModel.ListSortDirection.Descending)
-                    ' Row 3's age cell clicked, rows 2-3 (ages 30, 20) picked by their headers, then
-                    ' DELETE as the key reaches the grid.
+                    ' Row 3's age cell clicked, row 2's header clicked and row 3 shift-picked (ages 30,
+                    ' 20), then DELETE as the key reaches the grid.
                     g.CurrentCell = g.Rows(2).Cells("AGE/Comment")
                     ClickRowHeader(f, 1)
                     g.Rows(2).Selected = True
