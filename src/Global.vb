@@ -11,7 +11,9 @@ Module [Global]
     ' Mono's grid loses a block of picked rows part way through its own delete when the current
     ' cell sits in the block, and then fails; so under Mono DELETE on a block (the VGP table, the
     ' animation table) removes the rows from the bound view here, highest first, and the grid's own
-    ' delete then finds none picked (Windows' grid deletes the block itself).
+    ' delete then finds none picked (Windows' grid deletes the block itself). The current cell is
+    ' let go first: were it moved onto the VGP table's new-row line, the rows removed after that
+    ' would raise no RowsRemoved and the arrays would keep them.
     Public Sub DeletePickedRows(ByVal grid As DataGridView, ByVal e As KeyEventArgs)
         Dim picked() As Integer
         Dim i As Integer
@@ -22,6 +24,7 @@ Module [Global]
         Next i
         Array.Sort(picked)
         grid.ClearSelection()
+        grid.CurrentCell = Nothing
         For i = UBound(picked) To 0 Step -1
             If Not grid.Rows(picked(i)).IsNewRow Then CType(grid.DataSource, DataView).Delete(picked(i))
         Next i
