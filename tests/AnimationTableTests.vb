@@ -49,21 +49,9 @@ Public Class AnimationTableTests
         Return f.DataGridView1.Rows(i).Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.Value)).ToArray()
     End Function
 
-    ' Opens Animation > Table as the main window does, runs job on the open table, then closes it.
-    ' A failure in job is thrown again here (the table's message loop drops it).
+    ' Runs job on the table as the main window's Animation > Table opens it.
     Private Sub InTable(ByVal job As Action(Of frmAni))
-        Dim failure As Exception = Nothing
-        Dialogs.Answer(Of frmAni)(Sub(f)
-                                      Try
-                                          job(f)
-                                      Catch ex As Exception
-                                          failure = ex
-                                      Finally
-                                          f.Close()
-                                      End Try
-                                  End Sub)
-        ed.TableToolStripMenuItem1.PerformClick()
-        If failure IsNot Nothing Then Throw failure
+        Dialogs.InForm(ed.TableToolStripMenuItem1, job)
         Assert.Equal(0, Dialogs.Unanswered)
     End Sub
 

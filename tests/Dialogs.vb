@@ -13,6 +13,26 @@ Public Module Dialogs
         Queue(Function(f) f.GetType() Is GetType(T), Sub(f) handler(DirectCast(f, T)))
     End Sub
 
+    ''' <summary>
+    ''' Opens the form T through menu as its window does, runs job on it (job queues the answers of
+    ''' the dialogs it opens), then closes it. A failure in job is thrown again here (the form's
+    ''' message loop drops it).
+    ''' </summary>
+    Public Sub InForm(Of T As Form)(ByVal menu As ToolStripMenuItem, ByVal job As Action(Of T))
+        Dim failure As Exception = Nothing
+        Answer(Of T)(Sub(f)
+                         Try
+                             job(f)
+                         Catch ex As Exception
+                             failure = ex
+                         Finally
+                             f.Close()
+                         End Try
+                     End Sub)
+        menu.PerformClick()
+        If failure IsNot Nothing Then Throw failure
+    End Sub
+
     ''' <summary>Clicks the button captioned caption ("OK", "Yes", "No", "Cancel") on the next message box.</summary>
     Public Sub AnswerMessage(ByVal caption As String)
         Queue(Function(f) f.GetType().Name.Contains("MessageBox"), Sub(f) Press(f, caption))

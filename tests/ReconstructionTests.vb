@@ -44,11 +44,7 @@ Public Class ReconstructionTests
 
     ' Runs job on the animation table as the main window's Animation > Table opens it, then closes it.
     Private Shared Sub InAnimationTable(ByVal job As Action(Of frmAni))
-        Dialogs.Answer(Of frmAni)(Sub(a)
-                                      job(a)
-                                      a.Close()
-                                  End Sub)
-        GMAP2015.My.MyProject.Forms.frmEditor.TableToolStripMenuItem1.PerformClick()
+        Dialogs.InForm(GMAP2015.My.MyProject.Forms.frmEditor.TableToolStripMenuItem1, job)
     End Sub
 
     <Fact>

@@ -40,20 +40,9 @@ Public Class TablePlotTests
         Next
     End Sub
 
-    ' Opens the table as the main window's VGP > Table and Analysis does, runs job on it (job
-    ' queues the answers of the dialogs it opens), then closes it.
+    ' Runs job on the table as the main window's VGP > Table and Analysis opens it.
     Private Shared Sub InTable(ByVal job As Action(Of frmgrid))
-        Dim err As Exception = Nothing
-        Dialogs.Answer(Of frmgrid)(Sub(g)
-                                       Try
-                                           job(g)
-                                       Catch ex As Exception
-                                           err = ex
-                                       End Try
-                                       g.Close()
-                                   End Sub)
-        editor.TableToolStripMenuItem.PerformClick()
-        If err IsNot Nothing Then Throw New Exception("The job failed", err)
+        Dialogs.InForm(editor.TableToolStripMenuItem, job)
         Assert.Equal(0, Dialogs.Unanswered)
     End Sub
 
