@@ -30,4 +30,22 @@ Module [Global]
         Next i
     End Sub
 
+    ' Mono's grid selects the rows of a row header click but raises no RowHeaderMouseClick or
+    ' RowHeaderMouseDoubleClick, so the VGP table and the animation table run theirs from the
+    ' grid's mouse clicks through here (Windows' grid raises them itself).
+    Public Sub RowHeaderClick(ByVal grid As DataGridView, ByVal e As MouseEventArgs, ByVal handler As DataGridViewCellMouseEventHandler)
+        Dim hit As DataGridView.HitTestInfo = grid.HitTest(e.X, e.Y)
+        If Type.GetType("Mono.Runtime") IsNot Nothing And hit.Type = DataGridViewHitTestType.RowHeader Then handler(grid, New DataGridViewCellMouseEventArgs(hit.ColumnIndex, hit.RowIndex, e.X - hit.ColumnX, e.Y - hit.RowY, e))
+    End Sub
+
+    ' The index of the picked block's last row (Mono lists the rows of a shift-click upward in
+    ' another order, so the first picked row is not always the last).
+    Public Function LastPickedRow(ByVal grid As DataGridView) As Integer
+        Dim row As DataGridViewRow
+        LastPickedRow = 0
+        For Each row In grid.SelectedRows
+            If row.Index > LastPickedRow Then LastPickedRow = row.Index
+        Next row
+    End Function
+
 End Module

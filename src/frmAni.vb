@@ -767,11 +767,7 @@ Friend Class frmAni
 
     Private Sub DataGridView1_RowHeaderMouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles DataGridView1.RowHeaderMouseClick
 
-        ' The block's last row: Mono lists the rows of a shift-click upward in another order.
-        RowSelected = 0
-        For Each row As DataGridViewRow In DataGridView1.SelectedRows
-            If row.Index > RowSelected Then RowSelected = row.Index
-        Next
+        RowSelected = LastPickedRow(DataGridView1)
         RowSelected = RowSelected + 1
         RowNumbers = DataGridView1.SelectedRows.Count
         OPENSAVE.Erow = RowSelected
@@ -779,22 +775,18 @@ Friend Class frmAni
         If RowNumbers = 1 Then
             OPENSAVE.Gridx = RowSelected
         Else
-            ' The first entry of SelectedRows is taken as the last row of a contiguous block of
+            ' The highest picked row is taken as the last row of a contiguous block of
             ' RowNumbers rows. For example, a click on grid index 6 with 3 rows selected gives
             ' Erow 7 and Gridx 5 (1-based).
             OPENSAVE.Gridx = RowSelected - RowNumbers + 1
         End If
         OPENSAVE.Gridy = 1
     End Sub
-    ' Mono's grid selects the rows of a row header click but raises no RowHeaderMouseClick or
-    ' RowHeaderMouseDoubleClick, so the clicks run them here (Windows' grid raises them itself).
     Private Sub DataGridView1_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DataGridView1.MouseClick
-        Dim hit As DataGridView.HitTestInfo = DataGridView1.HitTest(e.X, e.Y)
-        If Type.GetType("Mono.Runtime") IsNot Nothing And hit.Type = DataGridViewHitTestType.RowHeader Then DataGridView1_RowHeaderMouseClick(sender, New DataGridViewCellMouseEventArgs(hit.ColumnIndex, hit.RowIndex, e.X - hit.ColumnX, e.Y - hit.RowY, e))
+        RowHeaderClick(DataGridView1, e, AddressOf DataGridView1_RowHeaderMouseClick)
     End Sub
     Private Sub DataGridView1_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DataGridView1.MouseDoubleClick
-        Dim hit As DataGridView.HitTestInfo = DataGridView1.HitTest(e.X, e.Y)
-        If Type.GetType("Mono.Runtime") IsNot Nothing And hit.Type = DataGridViewHitTestType.RowHeader Then DataGridView1_RowHeaderMouseDoubleClick(sender, New DataGridViewCellMouseEventArgs(hit.ColumnIndex, hit.RowIndex, e.X - hit.ColumnX, e.Y - hit.RowY, e))
+        RowHeaderClick(DataGridView1, e, AddressOf DataGridView1_RowHeaderMouseDoubleClick)
     End Sub
     Private Sub DataGridView1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DataGridView1.KeyDown
         DeletePickedRows(DataGridView1, e)
@@ -811,11 +803,7 @@ Friend Class frmAni
             OPENSAVE.filename = ""
         End If
 
-        ' The block's last row: Mono lists the rows of a shift-click upward in another order.
-        RowSelected = 0
-        For Each row As DataGridViewRow In DataGridView1.SelectedRows
-            If row.Index > RowSelected Then RowSelected = row.Index
-        Next
+        RowSelected = LastPickedRow(DataGridView1)
         RowSelected = RowSelected + 1
         RowNumbers = DataGridView1.SelectedRows.Count
         OPENSAVE.Erow = RowSelected

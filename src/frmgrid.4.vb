@@ -204,11 +204,7 @@ Partial Friend Class frmgrid
     Private Sub DataGridView1_RowHeaderMouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles DataGridView1.RowHeaderMouseClick
         ' The value is made 1-based to match the vgp index. Gridx takes the selection as one block
         ' ending at that row, so row 10 with 3 rows selected gives Gridx 8.
-        ' The block's last row: Mono lists the rows of a shift-click upward in another order.
-        RowSelected = 0
-        For Each row As DataGridViewRow In DataGridView1.SelectedRows
-            If row.Index > RowSelected Then RowSelected = row.Index
-        Next
+        RowSelected = LastPickedRow(DataGridView1)
         RowSelected = RowSelected + 1
         RowNumbers = DataGridView1.SelectedRows.Count
         Erow = RowSelected
@@ -221,11 +217,8 @@ Partial Friend Class frmgrid
         Text = RowSelected.ToString & "   " & RowNumbers.ToString
     End Sub
 
-    ' Mono's grid selects the rows of a row header click but raises no RowHeaderMouseClick, so the
-    ' click runs it here (Windows' grid raises it itself).
     Private Sub DataGridView1_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DataGridView1.MouseClick
-        Dim hit As DataGridView.HitTestInfo = DataGridView1.HitTest(e.X, e.Y)
-        If Type.GetType("Mono.Runtime") IsNot Nothing And hit.Type = DataGridViewHitTestType.RowHeader Then DataGridView1_RowHeaderMouseClick(sender, New DataGridViewCellMouseEventArgs(hit.ColumnIndex, hit.RowIndex, e.X - hit.ColumnX, e.Y - hit.RowY, e))
+        RowHeaderClick(DataGridView1, e, AddressOf DataGridView1_RowHeaderMouseClick)
     End Sub
 
     Private Sub DataGridView1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DataGridView1.KeyDown
