@@ -90,6 +90,7 @@ Module EULSUB
 
             ' Keeps the square root in the atan form of arccos real.
             If vl_vektor >= 1 Then vl_vektor = 0.9999
+            If vl_vektor <= -1 Then vl_vektor = -0.9999
             vl_vektor = PI / 2 - Math.Atan(vl_vektor / Math.Sqrt((-vl_vektor * vl_vektor) + 1))
 
             t = t / PIE
@@ -196,6 +197,7 @@ Module EULSUB
             rr = Math.Sin(LAT) * Math.Sin(Plat)
             P2 = x1 + y1 + rr
             If P2 >= 1 Then P2 = 0.99999
+            If P2 <= -1 Then P2 = -0.99999
             P2 = PI / 2 - Math.Atan(P2 / Math.Sqrt(1 - (P2 * P2)))
             RL = (PI / 2) - P2
             pallat(i) = (RL) / PIE
@@ -291,8 +293,8 @@ Module EULSUB
             EKM(i) = EFLAT(i) * 111.195
             ' Example: observed 10 against expected 350 gives -340, then +360 = 20.
             XFLAT(i) = A(i) + 360 - (iolddec(i) + 360)
-            If XFLAT(i) > 180 Then XFLAT(i) = XFLAT(i) - 360
             If XFLAT(i) < 0 Then XFLAT(i) = XFLAT(i) + 360
+            If XFLAT(i) > 180 Then XFLAT(i) = XFLAT(i) - 360
         Next i
     End Sub
     '//////////////////////////////////////////////////////////////////////////////////
