@@ -169,16 +169,16 @@ Friend Class Frmfish
 		ByVal eventSender As System.Object, _
 		ByVal eventArgs As System.EventArgs) Handles mnuWMF.Click
 		
-		' Every error resumes at the next line, so a failed save shows no message.
+		' Any error shows its message and ends the save.
 		On Error GoTo mnuwmfsave_Click_err
 		frmEditor.CMDialog1Save.Filter = "Picture (*.wmf)|*.wmf"
 		frmEditor.CMDialog1Save.FilterIndex = 1
-		frmEditor.CMDialog1Save.ShowDialog()
+		If frmEditor.CMDialog1Save.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
 		filename = frmEditor.CMDialog1Save.FileName
 		MDRAW.SavePicture(filename, 0)
 		Exit Sub 
 mnuwmfsave_Click_err: 
-		Resume Next
+		MsgBox(Err.Description)
 	End Sub
 	
 	Public Sub  mnyclip_Click( _
