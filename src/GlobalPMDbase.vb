@@ -213,7 +213,7 @@ Public Class GlobalPMDbase
         ' is tested against the low bound and HIMAGAGE against the high bound. With the defaults 0
         ' and 4000, a pole aged 250 to 300 passes. The remanence clause in strSQL goes last; it is
         ' Nothing until a mode is picked, and it then adds nothing.
-        BindingSource1.Filter = "Demagcode >=" & Demagcode & " AND LOMAGAGE >=" & LOMAGAGE & " AND HIMAGAGE <=" & HiMAGAGE & " AND CONTINENT LIKE" & keystring & _
+        BindingSource1.Filter = "Demagcode >=" & Demagcode & " AND LOMAGAGE >=" & LOMAGAGE.ToString(System.Globalization.CultureInfo.InvariantCulture) & " AND HIMAGAGE <=" & HiMAGAGE.ToString(System.Globalization.CultureInfo.InvariantCulture) & " AND CONTINENT LIKE" & keystring & _
         " AND PLACE LIKE" & Place & " AND Authors LIKE" & Author & " AND Year >=" & Val(TextBox8.Text) & strSQL
         ' The copy follows this order, so slot 1 of vgp gets the pole with the lowest LOMAGAGE.
         BindingSource1.Sort = "LOMAGAGE ASC"
@@ -234,7 +234,7 @@ Public Class GlobalPMDbase
         ' This is the last row index. With no rows it is -1, the loop does not run, and lenvgp
         ' ends as 0.
         reccount = BindingSource1.Count - 1
-        If reccount > 5000 Then
+        If reccount > 4999 Then
             ' When the cap applies, rows 0 to 4999 go into slots 1 to 5000.
             reccount = 4999
             Dim ty As String
