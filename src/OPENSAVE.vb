@@ -246,6 +246,8 @@ Module OPENSAVE
             FileClose(co)
             lenvgp = p - 1
         Catch
+            FileClose(co)
+            If p > 1 Then lenvgp = p - 1
             Exit Sub
 
         End Try
@@ -345,7 +347,8 @@ Module OPENSAVE
 
         ' At |cosalfa| = 1 the square root above is zero, so this check comes first to avoid
         ' dividing by zero.
-        If Math.Abs(cosalfa) = 1 Then arcangle = 0.0# : Exit Sub
+        If cosalfa = 1 Then arcangle = 0.0# : Exit Sub
+        If cosalfa = -1 Then arcangle = 180.0# : Exit Sub
 
         ' Arccos through its arctangent identity, acos(c) = pi/2 - atan(c / sqrt(1 - c^2)). For
         ' example, c = 0.5 gives pi/2 - 30 degrees, so 60 degrees.
