@@ -39,7 +39,7 @@ Public Class PrecambrianDBASE
         HMA = Val(TextBox6.Text) 'high isoage: only those at least up to isoage
 
         ' Keeps only poles whose LMA-HMA magnetic age range lies inside the entered range.
-        BindingSource1.Filter = "AV >=" & AVN & " AND Authors LIKE" & Authname & " AND Craton LIKE" & Cratonname & " AND C LIKE" & CountryName & " AND LMA>=" & LMA & " AND HMA<=" & HMA
+        BindingSource1.Filter = "AV >=" & AVN & " AND Authors LIKE" & Authname & " AND Craton LIKE" & Cratonname & " AND C LIKE" & CountryName & " AND LMA>=" & LMA.ToString(System.Globalization.CultureInfo.InvariantCulture) & " AND HMA<=" & HMA.ToString(System.Globalization.CultureInfo.InvariantCulture)
         BindingSource1.Sort = "Age ASC, Craton ASC"
 
         ' The grid shows the unfiltered BindingSource2 until the first filter.
