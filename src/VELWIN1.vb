@@ -94,9 +94,15 @@ Module VELWIN1
                 vel_ant = vel_ant + (paleo_lat - 1)
 
             Next iv
+            If LCase(Left(hp(17), 1)) <> "a" Then FileClose(TT)
         End If
         If LCase(Left(hp(17), 1)) = "a" Then
 
+            merge = ""
+            open_vgp(filevgp, merge)
+            av = lenvgp
+            VELWIN1.PALEO_LAT(rlat, rlon, paleo_lat, invert)
+            DEC_INC(rlat, rlon, paleo_lat, invert)
             profnumber = -1
             SPLINEFITTING(dr, profnumber)
             calc_drift(paleo_lat, dr, HISTO_NO)
@@ -243,7 +249,7 @@ Module VELWIN1
             rakkjse = ((a - b) * Math.Sin(lon) + (c - d) * Math.Cos(lon)) / D2
 
             If rakkjse >= 1 Then rakkjse = .9999
-            If rakkjse = -1 Then rakkjse = -.9999
+            If rakkjse <= -1 Then rakkjse = -.9999
             ' PI/2 - Atan(x / Sqrt(1 - x*x)) is arccos(x), and the clamp keeps the square root
             ' above zero.
             rakkjse = (PI / 2) - Math.Atan(rakkjse / Math.Sqrt(-rakkjse * rakkjse + 1))
@@ -391,8 +397,9 @@ Module VELWIN1
             Dim cos_delta_P As Object
             cos_delta_P = XX + YY + ZZ
             If cos_delta_P >= 1 Then cos_delta_P = .99999
+            If cos_delta_P <= -1 Then cos_delta_P = -.99999
 
-            ' Same arccos identity as in DEC_INC; only values at or above 1 are clamped here.
+            ' Same arccos identity as in DEC_INC, clamped the same way.
             cos_delta_P = (PI / 2) - Math.Atan(cos_delta_P / Math.Sqrt(1 - cos_delta_P * cos_delta_P))
 
             delta_D = (PI / 2) - cos_delta_P
