@@ -42,6 +42,9 @@ Friend Class frmAni
                         ktemp = OPENSAVE.ANIANG(ktemp3)
                         OPENSAVE.ANIANG(ktemp3) = OPENSAVE.ANIANG(ktemp2)
                         OPENSAVE.ANIANG(ktemp2) = ktemp
+                        ktemp = OPENSAVE.anicom(ktemp3)
+                        OPENSAVE.anicom(ktemp3) = OPENSAVE.anicom(ktemp2)
+                        OPENSAVE.anicom(ktemp2) = ktemp
                         kswap = 0
                     End If
                 Next ktemp2
@@ -317,6 +320,8 @@ Friend Class frmAni
                             OPENSAVE.v(K) = vlat
                         Next K
                     End If   'v9 <> 0
+                Else
+                    OPENSAVE.lencon = 0
                 End If
                 For N = 1 To OPENSAVE.lencon
                     If OPENSAVE.v(N) <= 90 Then
@@ -338,7 +343,12 @@ Friend Class frmAni
                     End If   'if v(n)<=
                 Next N
 
-                PrintLine(1, lenrec)
+                If endhc = 0 Then
+                    PrintLine(1, "end")
+                    lenrec = lenrec + 1
+                    PrintLine(1, lenrec)
+                    endhc = -1
+                End If
             Next m
 
             ' The file is closed off with two "end" lines.
@@ -417,6 +427,8 @@ Friend Class frmAni
                             OPENSAVE.v(K) = vlat
                         Next K
                     End If   'v9 <> 0
+                Else
+                    OPENSAVE.lencon = 0
                 End If
                 For N = 1 To OPENSAVE.lencon
                     ' Latitudes above 90 become GMT ">" segment separators, and each continent
@@ -527,6 +539,7 @@ Friend Class frmAni
                 End If
             Next D
             OPENSAVE.lenani = C
+            Call load_ani()
         Catch
         End Try
     End Sub
@@ -693,8 +706,9 @@ Friend Class frmAni
             Dim wetext As String
             wetext = InputBox("Select W(-) or  E(+) Translation in degrees", bestend, wang)
             ' An empty entry or Cancel counts as 0, and 0 changes nothing. A non-numeric entry
-            ' makes CSng throw.
+            ' also counts as 0.
             If wetext = "" Then wetext = "0"
+            If Not IsNumeric(wetext) Then wetext = "0"
             OPENSAVE.addang = CSng(wetext)
             If OPENSAVE.addang <> 0 Then
                 Gridx = OPENSAVE.Gridx
