@@ -24,8 +24,10 @@ Partial Public Class frmEditor
             ' A point at 0,0 or with h over 500 ends the current line.
             If v(i) = 0 And h(i) = 0 Then
                 ll = "on"
+                GoTo 99
             ElseIf h(i) > 500 Then
                 ll = "on"
+                GoTo 99
             Else
                 If v(i) > 90 Then GoTo 99
 
@@ -275,6 +277,16 @@ Partial Public Class frmEditor
                     y = 0.4 * circ * e4 * pie * Math.Cos(e5 * pie) * -1
                     x = 0.4 * circ * e5 * pie
                 ElseIf cnet = "moll" Then
+                    If Not (e5 = 0 Or e5 = 90 Or e5 = -90) Then
+                        t = e5
+                        dc1 = 100
+                        Do While Math.Abs(dc1) > 0.0000001
+                            dc1 = -(t * pie + Math.Sin(t * pie) - PI * Math.Sin(e5 * pie)) / (1 + Math.Cos(t * pie))
+                            dc1 = dc1 / pie
+                            t = t + dc1
+                        Loop
+                        e5 = t / 2
+                    End If
                     y = 0.45 * circ * 2 * Math.Sqrt(2) * Math.Cos(e5 * pie) * (e4 * pie / PI) * -1
                     x = 0.45 * circ * Math.Sqrt(2) * Math.Sin(e5 * pie)
                 Else
