@@ -118,12 +118,12 @@ Partial Public Class frmEditor
                 If OPENSAVE.draw_symbol <> "" Then
 
                     If OPENSAVE.symbol_select = 1 Then '    white -filled circle
-                        MDraw.LineColor = ColorTranslator.FromOle(OPENSAVE.vred)
                         Call Add_Object_Square(xfmin, yfmin, System.Drawing.ColorTranslator.ToOle(System.Drawing.Color.White))
+                        MDraw.LineColor = ColorTranslator.FromOle(OPENSAVE.vred)
 
                     ElseIf OPENSAVE.symbol_select = 2 Then '   red  filled circle
-                        MDraw.LineColor = ColorTranslator.FromOle(OPENSAVE.vred)
                         Call Add_Object_Square(xfmin, yfmin, OPENSAVE.vred)
+                        MDraw.LineColor = ColorTranslator.FromOle(OPENSAVE.vred)
 
 
                     ElseIf OPENSAVE.symbol_select = 3 Then '   star
@@ -513,6 +513,7 @@ Partial Public Class frmEditor
 
 		If OPENSAVE.md_count = 0 Then GoTo 1422
 		If OPENSAVE.md_count / 2 <= 1 Then
+			OPENSAVE.md_count = 0
 			Exit Sub
 		End If
 		' shade95 chooses a filled polygon over a plain outline.
