@@ -533,7 +533,8 @@ Partial Public Class frmEditor
             ViewShapefileInfoToolStripMenuItem.Enabled = True
             mo = "CON"
             Call redraw()
-        Catch
+        Catch ex As Exception
+            MsgBox("Error occurred trying to read shapefile: " & ex.Message, MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
