@@ -171,13 +171,13 @@ Partial Public Class frmEditor
         For i = 1 To lenvgp
           a = vgp(7, i) - 90
           Latitude = vgp(6, i)
-          Xc(i - 1) = Cos(a * PI / 180) * Cos(Latitude * PI / 180)
-          Yc(i - 1) = Sin(a * PI / 180) * Cos(Latitude * PI / 180)
-          Zc(i - 1) = Sin(Latitude * PI / 180)
+          Xc(i) = Cos(a * PI / 180) * Cos(Latitude * PI / 180)
+          Yc(i) = Sin(a * PI / 180) * Cos(Latitude * PI / 180)
+          Zc(i) = Sin(Latitude * PI / 180)
         Next
         vvgp = 1
         fargeStr = ColorTranslator.ToOle(Color.Red).ToString
-        TiltNDraw(Xc, Yc, Zc, lenvgp - 1, TiltSouth - 90, TiltEast, fargeStr, WhiteCol)
+        TiltNDraw(Xc, Yc, Zc, lenvgp, TiltSouth - 90, TiltEast, fargeStr, WhiteCol)
 
       End If
     ElseIf mo = "CON" Then
