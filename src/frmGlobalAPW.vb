@@ -69,6 +69,7 @@ Friend Class frmGlobalAPW
         ' The table stays open on the fixed number 101 across the whole loop while the other files
         ' take FreeFile numbers.
         FileOpen(101, gm_pat + "\system\APW\World" + Trim(Text5.Text) + ".xls", OpenMode.Output)
+        Try
 
         Dim txt As String
 
@@ -243,16 +244,16 @@ Friend Class frmGlobalAPW
 
                     res_string = res_string + VB6.Format(vgp(3, n2), "0.0") & Chr(9)
 
-                    ' Assumes a name line of at least two characters, since Strings.Right rejects
-                    ' a negative length. A name line "4 ABC" gives Q = "4" and Formation = "ABC".
-                    res_string = res_string + Strings.Right(gp(n2), Len(gp(n2)) - 2) & Chr(9)
+                    ' A name line shorter than three characters gives an empty Formation.
+                    ' A name line "4 ABC" gives Q = "4" and Formation = "ABC".
+                    res_string = res_string + Mid(gp(n2), 3) & Chr(9)
                     res_string = res_string + VB6.Format(g1(n2), "0.0") & Chr(9)
 
                     res_string = res_string + VB6.Format(g2(n2), "0.0") & Chr(9)
 
                     ' Each branch appends the same number of tab fields, so the columns stay
                     ' aligned whether values or blanks are written.
-                    If g1(n2) <> g22(n2) And g2(n2) <> g12(n2) Then
+                    If (Check2.Checked Or Check4.Checked) And g1(n2) <> g22(n2) And g2(n2) <> g12(n2) Then
                         res_string = res_string + VB6.Format(g22(n2), "0.0") & Chr(9)
 
                         res_string = res_string + VB6.Format(g12(n2), "0.0") & Chr(9)
@@ -299,6 +300,9 @@ Friend Class frmGlobalAPW
 
         tda = New Integer() {101}
         FileClose(tda)
+        Finally
+            FileClose(101, filen)
+        End Try
 
         filevgp = gm_pat + "\system\APW\World" + plotFN
         merge = ""

@@ -93,9 +93,9 @@ Public Class GlobalApwTests
         Assert.Equal(14, OPENSAVE.lenvgp)
         Assert.Equal(14, DirectCast(g.DataGridView1.DataSource, DataView).Count)
         ' The 50 Ma pole of plate 101 turned 10 degrees south; the table: Q, a95, name, pole, corrected
-        ' pole (0.0 when no correction is made), rotated pole, rotation, plate, age.
+        ' pole (blank when no correction is made), rotated pole, rotation, plate, age.
         Dim row = IO.File.ReadAllLines(Path.Combine(apw, "World701.xls"))(1).Split(CChar(vbTab))
-        Assert.Equal({"4", "5.0", "p101", "60.0", "20.0", "0.0", "0.0", "50.0", "20.0", "( 0/ 110/ 10)", " 101", "50.0", ""}, row)
+        Assert.Equal({"4", "5.0", "p101", "60.0", "20.0", " ", " ", "50.0", "20.0", "( 0/ 110/ 10)", " 101", "50.0", ""}, row)
     End Sub
 
     <Fact>
