@@ -37,10 +37,9 @@ Public Class frmGreatNet
         ' from Button1).
         If stopp < start Then Exit Sub
         ReDim s(6), eigenvalue(3), eigen(3, 3), v3z3(3, 3), v3x3(3), dcoa(3)
-        ' These arrays are indexed by pole number, not position, so stopp must stay within 50 here
-        ' and 500 below.
-        ReDim pmcpx(50), pmcpy(50), pmcpz(50), dd(3), ddd(3), storee(3, 3), oldeigen(3, 3)
-        ReDim decvgp(500), incvgp(500), pmagdown(500)
+        ' These arrays are indexed by pole number, not position, so they are sized to stopp.
+        ReDim pmcpx(stopp), pmcpy(stopp), pmcpz(stopp), dd(3), ddd(3), storee(3, 3), oldeigen(3, 3)
+        ReDim decvgp(stopp), incvgp(stopp), pmagdown(stopp)
 
         'degrees to radians
         reciprecrad = 180 / (Math.Atan(1) * 4)
