@@ -23,6 +23,7 @@ Friend Class frmMoving
         vgplen = 0
 
         incer = Val(Text2.Text)
+        If incer = 0 Then Exit Sub
         tinc = Val(Text1.Text)
         ' Windows start half a window before age 0 and step by the increment. With length 20,
         ' increment 10 and last age 45, the windows are -10..10, 0..20 up to 30..50. The last row
@@ -189,6 +190,7 @@ Friend Class frmMoving
             V3 = V3 + 360
         End If
         V4 = System.Math.Atan(V6S / System.Math.Sqrt(V4S * V4S + V5S * V5S + 0.0001)) / Pie
+        If vgplen >= UBound(qimage) Then Exit Sub
         List1.Items.Add(Wistart & " to " & Wiend & ": Lat=" & VB6.Format(StatDec, "0.0") & " Long=" & VB6.Format(StatInc, "0.0") & " A95=" & VB6.Format(Stata95, "0.0") & " N=" & nCount)
         ' The list line above already shows 0, and only the stored cone becomes 20.
         If Stata95 = 0 Then Stata95 = 20 ' sorts stops-crashes when SeqGoodness double checks for logic
