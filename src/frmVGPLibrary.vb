@@ -15,10 +15,10 @@ Public Class frmVGPLibrary
             ' The bare name (a FileInfo from GetFiles shows its full path under Mono).
             vgpfile = fri.Name
 
-            ' InStr is 1-based and gives 0 when absent, so only F6 after the first character sends
-            ' a file to ListBox2; a name starting with F6 stays in ListBox1.
+            ' InStr is 1-based and gives 0 when absent, so F6 anywhere in the name, including
+            ' the first character, sends a file to ListBox2.
             count1 = InStr(vgpfile, "F6")
-            If count1 > 1 Then
+            If count1 > 0 Then
                 ListBox2.Items.Add(vgpfile)
             Else
                 ListBox1.Items.Add(vgpfile)
