@@ -150,7 +150,7 @@ Partial Friend Class frmgrid
     End Sub
 
     Public Sub mnuFileItem_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnufileitem.Click
-        ' An exception in any case below ends the handler with no message.
+        ' An exception in any case below ends the handler with a message.
         Dim i, a, fline, ps As Object
         Dim index As Short = mnufileitem.GetIndex(eventSender)
         Dim fnum As String
@@ -203,6 +203,7 @@ Partial Friend Class frmgrid
                     ' Loading starts at row 1, so the file replaces the rows in memory; lenvgp
                     ' becomes the number of records read.
                     a = 1
+                    Try
                     Do While Not EOF(1)
                         ' Each record holds 14 fields; only the second (name) and the sixth to
                         ' eighth (columns 1 to 3) are kept.
@@ -222,8 +223,10 @@ Partial Friend Class frmgrid
                         Input(1, fnum)
                         a = a + 1
                     Loop
+                    Finally
                     OPENSAVE.lenvgp = a - 1
                     FileClose(1)
+                    End Try
 
                     'drop trailing empty poles and close
                 Case 8
@@ -242,7 +245,8 @@ Partial Friend Class frmgrid
                     Close()
 
             End Select
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Error")
         End Try
     End Sub
 
