@@ -91,15 +91,16 @@ Partial Friend Class frmgrid
 	End Sub
 
     Public Sub mnuV_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuV.Click
-		' Any error from the dialog or from saving is dropped without a message.
+		' Any error from the dialog or from saving is shown in a message.
 		Try
 			frmEditor.CMDialog1Save.Filter = "VGP files (*.vgp)|*.vgp"
 			frmEditor.CMDialog1Save.FilterIndex = 1
 			frmEditor.CMDialog1Save.FileName = "*.vgp"
-			frmEditor.CMDialog1Save.ShowDialog()
+			If frmEditor.CMDialog1Save.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
 			filevgp = frmEditor.CMDialog1Save.FileName
 			CloseFile(filevgp)
 		Catch ex As Exception
+			MsgBox(ex.Message, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Error")
 		End Try
 	End Sub
 	
