@@ -145,7 +145,7 @@ Partial Friend Class frmgrid
         Dim i As Integer
         txt = InputBox("Type f-factor (0 to 1)", , 0.6)
         If txt = "" Then Exit Sub
-        FLAT_FACTOR = txt
+        FLAT_FACTOR = Val(txt)
 
         For i = 1 To OPENSAVE.lenvgp
             OPENSAVE.vgp(8, i) = FLAT_FACTOR
@@ -188,7 +188,7 @@ Partial Friend Class frmgrid
         frmEditor.CMDialog1Open.FileName = "*.gsl"
         frmEditor.CMDialog1Save.FileName = "*.gsl"
 
-        frmEditor.CMDialog1Open.ShowDialog()
+        If frmEditor.CMDialog1Open.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
 
         tfil = frmEditor.CMDialog1Open.FileName
         tfil = Trim(tfil)
@@ -197,6 +197,7 @@ Partial Friend Class frmgrid
 
         t = 1
 
+        Try
         Do While Not EOF(1)
 
             Input(1, OPENSAVE.gp(t))
@@ -216,6 +217,9 @@ Partial Friend Class frmgrid
 
             t = t + 1
         Loop
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Warning")
+        End Try
 
         ' t ends one past the last record read, so an empty file gives lenvgp = 0.
         OPENSAVE.lenvgp = t - 1
@@ -301,9 +305,10 @@ Partial Friend Class frmgrid
     Private Sub SaveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem.Click
 
         Try
-            ' Any exception from CloseFile is ignored and the handler just returns.
+            ' Any exception from CloseFile is reported and the handler then returns.
             OPENSAVE.CloseFile((OPENSAVE.filevgp))
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Warning")
             GoTo jabba
         End Try
         Exit Sub
@@ -320,7 +325,7 @@ jabba:
     Private Sub CheckPolesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckPolesToolStripMenuItem.Click
         Dim lat1, mut, lon1, ref_lat, ref_lon, dp_dum, dm_dum, age_dum As Object
         Dim ref_pollat, ref_pollon As Object
-        Dim lat_diff As Double
+        Dim lat_diff, lon_diff As Double
         Dim plon_cor, length As Object
         Dim i As Integer
 
@@ -356,7 +361,9 @@ jabba:
 
             ' The difference is planar in degrees of latitude and longitude, not a great-circle
             ' distance. For example, (80, 20) against (77, 24) gives 5.
-            lat_diff = Math.Sqrt((Math.Abs(OPENSAVE.vgp(6, i) - ref_pollat)) ^ 2 + (Math.Abs(OPENSAVE.vgp(7, i) - ref_pollon)) ^ 2)
+            lon_diff = Math.Abs(OPENSAVE.vgp(7, i) - ref_pollon)
+            If lon_diff > 180 Then lon_diff = 360 - lon_diff
+            lat_diff = Math.Sqrt((Math.Abs(OPENSAVE.vgp(6, i) - ref_pollat)) ^ 2 + lon_diff ^ 2)
             OPENSAVE.PoleDiff(i) = lat_diff
 
         Next
