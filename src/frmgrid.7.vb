@@ -112,8 +112,9 @@ Partial Class frmgrid
             lenvgp = k - 1
             gridmode = ""
             load_grid()
-        Catch
+        Catch ex As Exception
             FileClose()
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Error")
         End Try
     End Sub
 
@@ -132,6 +133,7 @@ Partial Class frmgrid
         minage = Val(InputBox("Mimum Age", , 245))
         maxage = Val(InputBox("Maximum Age", , 545))
         FileOpen(70, gm_pat & "\data_cylelio\kimberlites\KIM_SIMPLE_SORT.csv", OpenMode.Input)
+        Try
         Dim Tline As String
         Tline = LineInput(70)
         Dim site As String
@@ -179,6 +181,10 @@ Partial Class frmgrid
         lenvgp = k - 1
         gridmode = ""
         load_grid()
+        Catch
+            FileClose(70)
+            Throw
+        End Try
     End Sub
 #End Region
 
