@@ -4,10 +4,15 @@ Imports VB6 = Microsoft.VisualBasic.Compatibility.VB6
 Friend Class SmallC
     Inherits System.Windows.Forms.Form
 
+    Private fitDone As Boolean
+
     Private Sub Command1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command1.Click
         ' small_circles already wrote the fitted pole into slot lenvgp + 1, so raising the count
         ' alone adds it to the pole list.
-        lenvgp = lenvgp + 1
+        If fitDone Then
+            lenvgp = lenvgp + 1
+            fitDone = False
+        End If
 
     End Sub
 
@@ -278,6 +283,7 @@ Friend Class SmallC
             If v(2, j) = 0 Then dec(j) = 0
 15:
             dec(j) = dec(j) / pie
+            If v(1, j) = 0 Then GoTo 17
             If v(1, j) > 0 Then GoTo 16
             dec(j) = 180 + dec(j)
             GoTo 17
@@ -556,6 +562,7 @@ Friend Class SmallC
         vgp(7, lenvgp + 1) = rinc(180)
 
         gp(lenvgp + 1) = "Smallcircle Fit: Variance(rms) = " & Str(Format(xsdel(180), "#.###"))
+        fitDone = True
 
 
     End Sub
