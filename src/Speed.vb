@@ -177,7 +177,7 @@ Partial Friend Class Speed
     Public Sub ARC(ByVal d1 As Double, ByVal i1 As Double, ByVal d2 As Double, ByVal i2 As Double, ByRef arcangle As Double)
         ' passed 2 positions and finds the minimum arc between them
         '* 20 Feb, 1996 - corrected for arctangent of a negative
-        '*             If Abs(x) = 1 then angle is 0.0
+        '*             If x = 1 then angle is 0.0, if x = -1 it is 180.0
         '* arcangle returned in degrees; declinations are passed in degrees
         Const PI_180 As Double = 0.017453292519943295
         Dim dp As Double, x1 As Double, y1 As Double, z1 As Double, x2 As Double, y2 As Double, z2 As Double
@@ -186,10 +186,12 @@ Partial Friend Class Speed
         CARTESIAN(1, d1, i1, x1, y1, z1)
         CARTESIAN(1, d2, i2, x2, y2, z2)
         dp = x1 * x2 + y1 * y2 + z1 * z2
-        ' When abs(dp) = 1, the division below would be by zero. Both coincident (dp = 1) and
-        ' antipodal (dp = -1) points take this branch and return 0.
-        If Abs(dp) = 1 Then
+        ' When abs(dp) = 1, the division below would be by zero. Coincident points (dp = 1)
+        ' return 0 and antipodal points (dp = -1) return 180.
+        If dp = 1 Then
             arcangle = 0.0
+        ElseIf dp = -1 Then
+            arcangle = 180.0
         Else
             ' This is acos(dp) written as pi/2 - atan(dp / sqrt(1 - dp^2)), giving the angle
             ' between the two unit vectors in radians.
