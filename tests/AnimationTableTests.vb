@@ -198,10 +198,9 @@ Public Class AnimationTableTests
     <Fact>
     Public Sub ExportToGmt_WritesEachOutlineReconstructed()
         ' Row 1 turns 10 degrees about the north pole; row 2 is written as read, its pen-up
-        ' record as a segment break.
+        ' record as a segment break; row 3's outline is missing, so it writes only its break.
         TestProgram.WriteC97(Cont("1a") & ".c97", {{20, 10}, {30, -5}})
         TestProgram.WriteC97(Cont("2b") & ".c97", {{40, 0}, {999, 99}, {50, 1}})
-        OPENSAVE.lenani = 2
         Dim yx = Path.Combine(data, "data/output/gmap_gmt.yx")
         InTable(Sub(f)
                     Dialogs.AnswerInput(yx)
@@ -209,7 +208,7 @@ Public Class AnimationTableTests
                 End Sub)
         Dim lines = IO.File.ReadAllLines(yx).Select(Function(l) String.Join(" ", l.Split({" "c, vbTab(0)}, StringSplitOptions.RemoveEmptyEntries))).ToArray()
         Assert.Equal({"30.000000 10.000000", "40.000000 -5.000000", ">",
-                      "40.000000 0.000000", ">", "50.000000 1.000000", ">"}, lines)
+                      "40.000000 0.000000", ">", "50.000000 1.000000", ">", ">"}, lines)
     End Sub
 
     <Fact>

@@ -48,12 +48,13 @@ Public Module Dialogs
               End Sub)
     End Sub
 
-    ''' <summary>Answers the next open or save file dialog with fileName.</summary>
+    ''' <summary>Answers the next open or save file dialog with fileName, or cancels it when fileName is Nothing.</summary>
     Public Sub AnswerFile(ByVal fileName As String)
         ' Mono's file dialog opens on the desktop folder and stops with a message where it is missing.
         Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory))
         Queue(Function(f) f.GetType().FullName.StartsWith("System.Windows.Forms.CommonDialog"),
               Sub(f)
+                  If fileName Is Nothing Then Press(f, "Cancel") : Return
                   ' The file name box is the editable one of the dialog's two combo boxes.
                   For Each c As Control In f.Controls
                       If TypeOf c Is ComboBox AndAlso DirectCast(c, ComboBox).DropDownStyle <> ComboBoxStyle.DropDownList Then c.Text = fileName
