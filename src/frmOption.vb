@@ -2,7 +2,7 @@ Option Strict Off
 Option Explicit On
 Friend Class frmOption
 
-	' The plot settings the drawing reads (frmEditor.4.vb): each box shows the current value and OK
+	' The plot settings the drawing reads (frmEditor.VgpDisplay.vb): each box shows the current value and OK
 	' stores them; save_defaults writes them to the settings file at Exit. The colours are OLE
 	' colours, kept here in the colour buttons until OK.
 	Private Sub frmOption_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
