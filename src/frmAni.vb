@@ -705,11 +705,10 @@ Friend Class frmAni
             Dim wang As Single = 0
             Dim wetext As String
             wetext = InputBox("Select W(-) or  E(+) Translation in degrees", bestend, wang)
-            ' An empty entry or Cancel counts as 0, and 0 changes nothing. A non-numeric entry
-            ' also counts as 0.
+            ' An empty entry or Cancel counts as 0, and 0 changes nothing. Val reads a non-numeric
+            ' entry as 0 too.
             If wetext = "" Then wetext = "0"
-            If Not IsNumeric(wetext) Then wetext = "0"
-            OPENSAVE.addang = CSng(wetext)
+            OPENSAVE.addang = Val(wetext)
             If OPENSAVE.addang <> 0 Then
                 Gridx = OPENSAVE.Gridx
                 Erow = OPENSAVE.Erow
