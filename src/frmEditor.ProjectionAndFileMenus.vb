@@ -595,7 +595,7 @@ Partial Public Class frmEditor
             CMDialog1Open.Filter = "VGP Files (*.vgp)|*.vgp"
             CMDialog1Open.FilterIndex = 1
             CMDialog1Open.FileName = "*.vgp"
-            CMDialog1Open.ShowDialog()
+            If CMDialog1Open.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
             filevgp = CMDialog1Open.FileName
             merge = ""
             OPENSAVE.open_vgp(filevgp, merge)

@@ -238,7 +238,7 @@ Partial Public Class frmEditor
             CMDialog1Open.FilterIndex = 1
 
             CMDialog1Open.FileName = "*.vgp"
-            CMDialog1Open.ShowDialog()
+            If CMDialog1Open.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
             filevgp = CMDialog1Open.FileName
             merge = "y"
             ' merge = "y" tells open_vgp to add to the loaded VGPs; the library path passes ""
@@ -263,7 +263,7 @@ Partial Public Class frmEditor
             CMDialog1Save.FilterIndex = 1
 
             CMDialog1Save.FileName = "*.vgp"
-            CMDialog1Save.ShowDialog()
+            If CMDialog1Save.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
             filevgp = CMDialog1Save.FileName
             CloseFile(filevgp)
         Catch
@@ -378,7 +378,7 @@ Partial Public Class frmEditor
             CMDialog1Save.Filter = "Animation files (*.A97)|*.A97"
             CMDialog1Save.FilterIndex = 1
             CMDialog1Save.FileName = "*.A97"
-            CMDialog1Save.ShowDialog()
+            If CMDialog1Save.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
             fileani = CMDialog1Save.FileName
             CloseFile(fileani)
         Catch

@@ -499,7 +499,7 @@ Partial Class frmgrid
             OpenFileDialog1.Filter = "VGP Files (*.vgp)|*.vgp"
             OpenFileDialog1.FilterIndex = 1
             OpenFileDialog1.FileName = "*.vgp"
-            OpenFileDialog1.ShowDialog()
+            If OpenFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
             filevgp = OpenFileDialog1.FileName
             merge = ""
             Call open_vgp(filevgp, merge)

@@ -354,6 +354,14 @@ Public Class MainWindowTests
         OPENSAVE.open_vgp(f, "")
         Assert.Equal(3, OPENSAVE.lenvgp)
         Assert.Equal({"Q site 0", "30", "100", "-6"}, {OPENSAVE.gp(1), CStr(OPENSAVE.vgp(7, 1)), CStr(OPENSAVE.vgp(10, 1)), CStr(OPENSAVE.vgp(6, 3))})
+        ' Cancel in Save As, Merge or Open keeps the file's name for the next save.
+        Dialogs.AnswerFile(Nothing)
+        ed.SaveAsToolStripMenuItem.PerformClick()
+        Dialogs.AnswerFile(Nothing)
+        ed.MergeToolStripMenuItem.PerformClick()
+        Dialogs.AnswerFile(Nothing)
+        ed.OpenToolStripMenuItem.PerformClick()
+        Assert.Equal(f, OPENSAVE.filevgp)
     End Sub
 
     <Fact>
@@ -387,6 +395,9 @@ Public Class MainWindowTests
         OPENSAVE.open_ani(f, "")
         Assert.Equal(3, OPENSAVE.lenani)
         Assert.Equal({"x\1a", "x\2b", "5", "300"}, {OPENSAVE.anicon(1), OPENSAVE.anicon(2), OPENSAVE.ANILONG(2), OPENSAVE.anicom(3)})
+        Dialogs.AnswerFile(Nothing)
+        ed.SaveAsToolStripMenuItem1.PerformClick()
+        Assert.Equal(f, OPENSAVE.fileani)
     End Sub
 
     ' The library panel: the age box with Apply, the +5 and -5 buttons (0..550 Ma), the filter.
