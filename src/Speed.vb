@@ -980,31 +980,36 @@ Partial Friend Class Speed
 
         Dim i1 As Integer
 
-        ' DataSource is the DataView set in Button1_Click. Count and Item are late-bound, which
-        ' needs Option Strict Off, and clicking export before any calculation leaves DataSource
-        ' empty.
-        For i1 = 0 To (DataGridView1.DataSource.Count - 1)
-            str = ""
+        Try
+            ' DataSource is the DataView set in Button1_Click. Count and Item are late-bound, which
+            ' needs Option Strict Off. Before any calculation DataSource is Nothing: the loop fails,
+            ' the error is shown, and file 11 is closed all the same.
+            For i1 = 0 To (DataGridView1.DataSource.Count - 1)
+                str = ""
 
-            str = DataGridView1.DataSource.Item(i1)("Time").ToString
-            str = str & vbTab & DataGridView1.DataSource.Item(i1)("RECONSTRUCTED Lat").ToString
-            str = str & vbTab & DataGridView1.DataSource.Item(i1)("Long").ToString
-            str = str & vbTab & DataGridView1.DataSource.Item(i1)("CALCULATED From-To").ToString
-            str = str & vbTab & DataGridView1.DataSource.Item(i1)("Velocity (cm/yr)").ToString
-            str = str & vbTab & DataGridView1.DataSource.Item(i1)("Angle").ToString
-            str = str & vbTab & DataGridView1.DataSource.Item(i1)("Stagepole Lat").ToString
-            str = str & vbTab & DataGridView1.DataSource.Item(i1)("Stagepole Long").ToString
-            str = str & vbTab & DataGridView1.DataSource.Item(i1)("Omega(Deg/Ma)").ToString
+                str = DataGridView1.DataSource.Item(i1)("Time").ToString
+                str = str & vbTab & DataGridView1.DataSource.Item(i1)("RECONSTRUCTED Lat").ToString
+                str = str & vbTab & DataGridView1.DataSource.Item(i1)("Long").ToString
+                str = str & vbTab & DataGridView1.DataSource.Item(i1)("CALCULATED From-To").ToString
+                str = str & vbTab & DataGridView1.DataSource.Item(i1)("Velocity (cm/yr)").ToString
+                str = str & vbTab & DataGridView1.DataSource.Item(i1)("Angle").ToString
+                str = str & vbTab & DataGridView1.DataSource.Item(i1)("Stagepole Lat").ToString
+                str = str & vbTab & DataGridView1.DataSource.Item(i1)("Stagepole Long").ToString
+                str = str & vbTab & DataGridView1.DataSource.Item(i1)("Omega(Deg/Ma)").ToString
 
-            PrintLine(11, str)
+                PrintLine(11, str)
 
-            'next row
-        Next
+                'next row
+            Next
 
-        Dim insert_date(0) As Integer
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Warning")
+        Finally
+            Dim insert_date(0) As Integer
 
-        insert_date(0) = 11
-        FileClose(insert_date)
+            insert_date(0) = 11
+            FileClose(insert_date)
+        End Try
 
     End Sub
 

@@ -93,15 +93,21 @@ Public Class VelocityTests
 
     <Fact>
     Public Sub Speed_SavesChartAsPdfAndTableAsText()
-        Dim pdf = Path.Combine(data, "v.pdf"), xls = Path.Combine(data, "v.xls")
+        Dim pdf = Path.Combine(data, "v.pdf"), xls = Path.Combine(data, "v.xls"), early, late As Exception
         InSpeed(Sub(f)
+                    ' An export before any calculation says it failed, and leaves the next export free to write.
+                    Dialogs.AnswerFile(xls)
+                    Dialogs.AnswerMessage("OK")
+                    early = Record.Exception(Sub() f.SaveAsExcelToolStripMenuItem.PerformClick())
                     f.Button1.PerformClick()
                     Dialogs.AnswerFile(pdf)
                     f.SaveAsWMFToolStripMenuItem.PerformClick()
                     Dialogs.AnswerFile(xls)
-                    f.SaveAsExcelToolStripMenuItem.PerformClick()
+                    late = Record.Exception(Sub() f.SaveAsExcelToolStripMenuItem.PerformClick())
                     f.Button2.PerformClick()
                 End Sub)
+        Assert.Null(early)
+        Assert.Null(late)
         Assert.StartsWith("%PDF", IO.File.ReadAllText(pdf))
         Dim lines = IO.File.ReadAllLines(xls)
         Assert.Equal(3, lines.Length)
