@@ -107,6 +107,7 @@ Public Class VelocityTests
                     f.Button2.PerformClick()
                 End Sub)
         Assert.Null(early)
+        Assert.Equal(0, Dialogs.Unanswered)
         Assert.Null(late)
         Assert.StartsWith("%PDF", IO.File.ReadAllText(pdf))
         Dim lines = IO.File.ReadAllLines(xls)
